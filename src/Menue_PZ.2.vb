@@ -1,0 +1,4 @@
+Partial Public Class Menue_PZ
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Spielbrett
+    Inherits System.Windows.Forms.Form
+
+End Class
