@@ -1224,7 +1224,7 @@ Public Class Auswertung
 
     Sub Bilder_laden()
         For i = 1 To 8
-            Bilder(i) = Image.FromFile(Pfad & "\Bilder\sprechen_" & i & ".jpg")
+            Bilder(i) = Image.FromFile(Pfad & "/Bilder/sprechen_" & i & ".jpg")
         Next i
     End Sub
 

@@ -25,25 +25,25 @@ Public Class Hilfe_PZ
                 Me.Text = "Prozentrechnung/Prozentwert gesucht/Hilfe"
                 ' Image.FromFile throws if the file is missing and keeps the file locked while the
                 ' image is in use.
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_PW.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_PW.jpg")
             Case "11"                                               ' Die Kennzahl 11 = Prozenrechnung / Grundwert gesucht
                 Me.Text = "Prozentrechnung/Grundwert gesucht/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_G.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_G.jpg")
             Case "12"                                               ' Die Kennzahl 12 = Prozenrechnung / Prozentsatz gesucht
                 Me.Text = "Prozentrechnung/Prozentsatz gesucht/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_PS.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_PS.jpg")
             Case "20"                                               ' Die Kennzahl 20 = Zinsrechnung / Zinsen gesucht
                 Me.Text = "Zinsrechnung/Zinsen gesucht/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Zinsen.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Zinsen.jpg")
             Case "21"                                               ' Die Kennzahl 21 = Zinsrechnung / Kapital gesucht
                 Me.Text = "Zinsrechnung/Kapital gesucht/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Kapital.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Kapital.jpg")
             Case "22"                                               ' Die Kennzahl 22 = Zinsrechnung / Zinssatz gesucht
                 Me.Text = "Zinsrechnung/Zinssatz gesucht/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Zinssatz.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Zinssatz.jpg")
             Case "23"                                               ' Die Kennzahl 23 = Zinsrechnung / Zeit gesucht
                 Me.Text = "Zinsrechnung/Zeit gesucht/Hilfe"
-                Bild = Image.FromFile(Pfad & "\Bilder\Hilfe_Zeit.jpg")
+                Bild = Image.FromFile(Pfad & "/Bilder/Hilfe_Zeit.jpg")
         End Select
         pb_hilfe.BackgroundImage = Bild
         ' The picture box and the button become usable only here, after the image is set. If

@@ -36,62 +36,62 @@ Public Class Lernspielhilfe
         Select Case Hilfefenster
             Case 1 'Startfenster'
                 cb_Inhalt.Text = "Startfenster"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Startfenster.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Startfenster.jpg")
 
             Case 10 'Anzahl der Lernwilligen'
                 cb_Inhalt.Text = "Anzahl der Lernwilligen"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Anzahl der Lernwilligen.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Anzahl der Lernwilligen.jpg")
 
             Case 15  'Lernspiel-Prozent-Zins'
                 cb_Inhalt.Text = "Lernspiel-Prozent-Zins"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Lernspiel-Prozent-Zins.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Lernspiel-Prozent-Zins.jpg")
 
             Case 20  'Übungen-beendet'
                 cb_Inhalt.Text = "Übungen-beendet"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-beendet.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-beendet.jpg")
 
             Case 201  'Arbeitsblatt drucken-Übungen'
                 cb_Inhalt.Text = "Arbeitsblatt drucken-Übungen"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken-Übungen.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken-Übungen.jpg")
 
             Case 25 'Übungen-Prozentrechnung'
                 cb_Inhalt.Text = "Übungen-Prozentrechnen"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-Prozentrechnen.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-Prozentrechnen.jpg")
             Case 251 'Übungen-Zinsrechnen'
                 cb_Inhalt.Text = "Übungen-Zinsrechnen"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Übungen-Zinsrechnen.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Übungen-Zinsrechnen.jpg")
 
             Case 30 'Auswertungsfenster'
                 cb_Inhalt.Text = "Auswertungsfenster"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Auswertungsfenster.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Auswertungsfenster.jpg")
 
             Case 31 ' Auswertung-Übung'
                 cb_Inhalt.Text = "Auswertung-Übung"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Auswertung-Übung.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Auswertung-Übung.jpg")
 
             Case 32 'Auswertung-Test'
                 cb_Inhalt.Text = "Auswertung-Test"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Auswertung-Test.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Auswertung-Test.jpg")
 
             Case 33 'Arbeitsblatt drucken-Titel'
                 cb_Inhalt.Text = "Arbeitsblatt drucken-Titel"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken-Titel.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken-Titel.jpg")
 
             Case 34 'Arbeitsblatt drucken-Auswertung'
                 cb_Inhalt.Text = "Arbeitsblatt drucken-Auswertung"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken-Auswertung.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken-Auswertung.jpg")
 
             Case 35 'Arbeitsblatt drucken'
                 cb_Inhalt.Text = "Arbeitsblatt drucken"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Arbeitsblatt drucken.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Arbeitsblatt drucken.jpg")
 
             Case 4 'Würfelspiel Start'
                 cb_Inhalt.Text = "Würfelspiel"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Würfelspiel.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Würfelspiel.jpg")
 
             Case 55  'Grundeinstellungen-Prozent-Zins'
                 cb_Inhalt.Text = "Grundeinstellungen-Prozent-Zins"
-                pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\Grundeinstellungen-Prozent-Zins.jpg")
+                pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Grundeinstellungen-Prozent-Zins.jpg")
 
 
         End Select
@@ -112,7 +112,7 @@ Public Class Lernspielhilfe
 
         cb_Inhalt.Text = Inhalt(Hilfenummer)
         cb_Inhalt.SelectAll()
-        pb_Hilfe.Image = Image.FromFile(Pfad & "\Hilfe\" & Inhalt(Hilfenummer) & ".jpg")
+        pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/" & Inhalt(Hilfenummer) & ".jpg")
     End Sub
     ''' <summary>
     ''' Returns 0 when no entry matches, the same as for the first topic.

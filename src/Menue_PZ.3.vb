@@ -10,14 +10,14 @@ Partial Public Class Menue_PZ
         Me.Icon = Auswertung.Icon
         ' Startbilder(0) is the board picture and Startbilder(1) to Startbilder(5) are Problem_1
         ' to Problem_5.
-        Startbilder(0) = Image.FromFile(Pfad & "\Sound\Tafel.jpg")
+        Startbilder(0) = Image.FromFile(Pfad & "/sound/Tafel.jpg")
         Dim k As Int16
         For k = 1 To 5
-            Startbilder(k) = Image.FromFile(Pfad & "\Sound\Problem_" & CStr(k) & ".jpg")
+            Startbilder(k) = Image.FromFile(Pfad & "/sound/Problem_" & CStr(k) & ".jpg")
         Next k
         Anfang_Spiel = True
         Mitspieler_laden() : Bilder_laden() : Bildzaehler = 1
-        pb_Prozent.BackgroundImage = Image.FromFile(Pfad & "\Bilder\KTH_Titel_Prozent_1.jpg")
+        pb_Prozent.BackgroundImage = Image.FromFile(Pfad & "/Bilder/KTH_Titel_Prozent_1.jpg")
         Aufforderungen_laden() : Bilder_laden() : Texte_laden()
         ' Must be set before Einstellungen, which enables the board game group only for more than
         ' one player.
@@ -58,7 +58,7 @@ Partial Public Class Menue_PZ
         'Werte auf 10 zurücksetzen: Zins und Prozent
 
         ' Brettspiel
-        Brettspiel = False : lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+        Brettspiel = False : lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         rb_Brettspiel_nein.Checked = True
         ' A board game needs at least two players, so with one player the option stays disabled
         ' and set to "nein".

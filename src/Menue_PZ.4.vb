@@ -166,7 +166,7 @@ Partial Public Class Menue_PZ
         Dim start As Short
         laenge = 4
         start = 0
-        Soundzeiten = File.ReadAllText(Pfad & "\Sound\Soundzeiten.txt")
+        Soundzeiten = File.ReadAllText(Pfad & "\sound\Soundzeiten.txt")
         For i As Short = 1 To 10
             ' Soundzeiten.txt is read as ten fixed-width fields of four characters with one
             ' separator character between them. Field i starts at (i - 1) * 5, so the starts are
@@ -218,7 +218,7 @@ Partial Public Class Menue_PZ
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
 
         Else
             TestenToolStripMenuItem.Text = "Übungsmodus"
@@ -273,18 +273,18 @@ Partial Public Class Menue_PZ
     Sub Bilder_laden()
         For i As Short = 1 To 8
             ' Image.FromFile keeps each file open for as long as its Bitmap exists.
-            Bilder(i) = CType(Image.FromFile(Pfad & "\Bilder\sprechen_" & i & ".jpg"), Bitmap) 'Animation
+            Bilder(i) = CType(Image.FromFile(Pfad & "/Bilder/sprechen_" & i & ".jpg"), Bitmap) 'Animation
         Next
-        Bilder(9) = CType(Image.FromFile(Pfad & "\Bilder\Hinweis.jpg"), Bitmap)
-        Bilder(10) = CType(Image.FromFile(Pfad & "\Bilder\Richtig.jpg"), Bitmap)
-        Bilder(11) = CType(Image.FromFile(Pfad & "\Bilder\Falsch.jpg"), Bitmap)
+        Bilder(9) = CType(Image.FromFile(Pfad & "/Bilder/Hinweis.jpg"), Bitmap)
+        Bilder(10) = CType(Image.FromFile(Pfad & "/Bilder/Richtig.jpg"), Bitmap)
+        Bilder(11) = CType(Image.FromFile(Pfad & "/Bilder/Falsch.jpg"), Bitmap)
         For i As Short = 1 To 10 'Titelbilder
-            Titelbilder(i) = CType(Image.FromFile(Pfad & "\Bilder\Titel" & i & ".jpg"), Bitmap)
+            Titelbilder(i) = CType(Image.FromFile(Pfad & "/Bilder/Titel" & i & ".jpg"), Bitmap)
         Next
         ' These are the same files as Bilder(1) to Bilder(8), loaded again as separate Bitmap
         ' objects.
         For i As Short = 1 To 8 'Sprechbilder
-            Sprechbilder(i) = CType(Image.FromFile(Pfad & "\Bilder\sprechen_" & i & ".jpg"), Bitmap)
+            Sprechbilder(i) = CType(Image.FromFile(Pfad & "/Bilder/sprechen_" & i & ".jpg"), Bitmap)
         Next
     End Sub
 
@@ -303,7 +303,7 @@ Partial Public Class Menue_PZ
             ' worksheet printing and clears the time limit.
             If rb_Brettspiel_ja.Checked = True Then 'Spiel laden
                 Brettspiel = True
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 TestenToolStripMenuItem.Text = "Übungsmodus"
                 TestenToolStripMenuItem.Enabled = False
                 AufgabenDruckenToolStripMenuItem.Enabled = False
@@ -315,7 +315,7 @@ Partial Public Class Menue_PZ
                 TestenToolStripMenuItem.Enabled = True
                 AufgabenDruckenToolStripMenuItem.Enabled = True
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg") ' laden
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg") ' laden
             End If
         Else
             TestenToolStripMenuItem.Enabled = True
@@ -323,7 +323,7 @@ Partial Public Class Menue_PZ
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         End If
 
 'Zufallswahl
@@ -422,7 +422,7 @@ Partial Public Class Menue_PZ
         Else
             If AZ_Spieler = 1 Then 'Alleine
                 Brettspiel = False
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
                 rb_Brettspiel_nein.Checked = True
                 gb_Brettspiel.Enabled = False
             Else
@@ -449,7 +449,7 @@ Partial Public Class Menue_PZ
             gb_Brettspiel.Enabled = False
             rb_Brettspiel_nein.Checked = True
             Brettspiel = False
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
             TestenToolStripMenuItem.Enabled = True
             AufgabenDruckenToolStripMenuItem.Enabled = True
         End If
@@ -477,8 +477,8 @@ Partial Public Class Menue_PZ
                             figur = "w_1"
                         End If
                     End If
-                    Spielfiguren(1) = CType(Image.FromFile(Pfad & "\Bilder\" & figur & ".jpg"), Bitmap)
-                    Spielfiguren(4) = CType(Image.FromFile(Pfad & "\Bilder\_" & figur & ".jpg"), Bitmap)
+                    Spielfiguren(1) = CType(Image.FromFile(Pfad & "/Bilder/" & figur & ".jpg"), Bitmap)
+                    Spielfiguren(4) = CType(Image.FromFile(Pfad & "/Bilder/_" & figur & ".jpg"), Bitmap)
                 Case 2
                     If Eigene_Wahl = False Then
                         figur = Spielerliste(2, 0)
@@ -489,8 +489,8 @@ Partial Public Class Menue_PZ
                             figur = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = CType(Image.FromFile(Pfad & "\Bilder\" & figur & ".jpg"), Bitmap)
-                    Spielfiguren(5) = CType(Image.FromFile(Pfad & "\Bilder\_" & figur & ".jpg"), Bitmap)
+                    Spielfiguren(2) = CType(Image.FromFile(Pfad & "/Bilder/" & figur & ".jpg"), Bitmap)
+                    Spielfiguren(5) = CType(Image.FromFile(Pfad & "/Bilder/_" & figur & ".jpg"), Bitmap)
                 Case 3
                     If Eigene_Wahl = False Then
                         figur = Spielerliste(3, 0)
@@ -501,8 +501,8 @@ Partial Public Class Menue_PZ
                             figur = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = CType(Image.FromFile(Pfad & "\Bilder\" & figur & ".jpg"), Bitmap)
-                    Spielfiguren(6) = CType(Image.FromFile(Pfad & "\Bilder\_" & figur & ".jpg"), Bitmap)
+                    Spielfiguren(3) = CType(Image.FromFile(Pfad & "/Bilder/" & figur & ".jpg"), Bitmap)
+                    Spielfiguren(6) = CType(Image.FromFile(Pfad & "/Bilder/_" & figur & ".jpg"), Bitmap)
             End Select
         Next
     End Sub

@@ -221,7 +221,7 @@ Partial Public Class Menue_PZ
 
             ' Image.FromFile throws if the picture is missing under Pfad, so Pfad must be set
             ' before any of these handlers or timers run.
-            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+            lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
         Else
             ' The dice board game needs at least two registered players. With one or none, the
             ' option is forced off and a message explains why.
@@ -230,7 +230,7 @@ Partial Public Class Menue_PZ
                 rb_Brettspiel_ja.Checked = True
                 Brettspiel = True
 
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Wuerfelspiel.jpg")
                 'Brettspiel darf nicht gemeinsam mit TestModus od. Arbeitsblatt drucken
                 TestenToolStripMenuItem.Text = "Übungsmodus" 'verhindert, dass Continue als Testmodus läuft
                 ' Turning on the board game also turns off the time limit, test mode and worksheet
@@ -250,7 +250,7 @@ Partial Public Class Menue_PZ
                 rb_Brettspiel_nein.Checked = True
                 Brettspiel = False
 
-                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "\Bilder\Kein_Wuerfelspiel.jpg")
+                lb_Wuerfelspiel.Image = Image.FromFile(Pfad & "/Bilder/Kein_Wuerfelspiel.jpg")
 
                 MessageBox.Show("Das Würfelspiel ist nur möglich, wenn mindestens 2 Spieler angemeldet sind")
             End If
@@ -366,10 +366,10 @@ Partial Public Class Menue_PZ
         For Nr = 1 To 3
             ' Mitspieler must be sized to at least (3, 3). Columns 0 to 3 hold the m_, w_, _m_ and
             ' _w_ pictures, e.g. Nr 2 loads "m_2.jpg", "w_2.jpg", "_m_2.jpg" and "_w_2.jpg".
-            Mitspieler(Nr, 0) = Image.FromFile(Pfad & "\Bilder\m_" & Nr & ".jpg")
-            Mitspieler(Nr, 1) = Image.FromFile(Pfad & "\Bilder\w_" & Nr & ".jpg")
-            Mitspieler(Nr, 2) = Image.FromFile(Pfad & "\Bilder\_m_" & Nr & ".jpg")
-            Mitspieler(Nr, 3) = Image.FromFile(Pfad & "\Bilder\_w_" & Nr & ".jpg")
+            Mitspieler(Nr, 0) = Image.FromFile(Pfad & "/Bilder/m_" & Nr & ".jpg")
+            Mitspieler(Nr, 1) = Image.FromFile(Pfad & "/Bilder/w_" & Nr & ".jpg")
+            Mitspieler(Nr, 2) = Image.FromFile(Pfad & "/Bilder/_m_" & Nr & ".jpg")
+            Mitspieler(Nr, 3) = Image.FromFile(Pfad & "/Bilder/_w_" & Nr & ".jpg")
         Next Nr
     End Sub
 
@@ -377,7 +377,7 @@ Partial Public Class Menue_PZ
         ' Startbilder is read from Bildzaehler up to 5, so it needs at least six entries. The wipe
         ' sound plays only from the third frame on (Bildzaehler 3, 4 and 5).
         pb_Start.Image = Startbilder(Bildzaehler)
-        If Bildzaehler > 2 Then My.Computer.Audio.Play(Pfad & "\Sound\Wischen.wav", AudioPlayMode.Background)
+        If Bildzaehler > 2 Then My.Computer.Audio.Play(Pfad & "\sound\Wischen.wav", AudioPlayMode.Background)
 
         Bildzaehler = Bildzaehler + 1
 
@@ -400,7 +400,7 @@ Partial Public Class Menue_PZ
         ' Titelbilder is shown from index 1 to 10, so it needs at least eleven entries. After the
         ' tenth frame the static title picture replaces it and the percent animation starts.
         If Bildzaehler = 11 Then
-            pb_Start.Image = Image.FromFile(Pfad & "\Bilder\GALMEZO_Titel_Prozent_0.jpg")
+            pb_Start.Image = Image.FromFile(Pfad & "/Bilder/GALMEZO_Titel_Prozent_0.jpg")
             pb_Prozent.Visible = True
             Bildzaehler = 1
             Timer_Startbild.Enabled = False
@@ -413,7 +413,7 @@ Partial Public Class Menue_PZ
 
         ' The frame number goes into the file name, e.g. Bildzaehler 3 loads
         ' "GALMEZO_Titel_Prozent_3.jpg". Frames 1 to 5 are shown, then the intro ends.
-        bild = Image.FromFile(Pfad & "\Bilder\GALMEZO_Titel_Prozent_" & Bildzaehler & ".jpg")
+        bild = Image.FromFile(Pfad & "/Bilder/GALMEZO_Titel_Prozent_" & Bildzaehler & ".jpg")
 
         pb_Prozent.Image = bild
 

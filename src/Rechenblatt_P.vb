@@ -90,7 +90,7 @@ Public Class Rechenblatt_P
         Musik = Menue_PZ.Musik
         Zeitgrenze = Menue_PZ.Zeitgrenze
         Zeit = Menue_PZ.Zeit
-        pb_Aufgabe.BackgroundImage = Image.FromFile(Pfad & "\Bilder\Prozentrahmen.jpg")
+        pb_Aufgabe.BackgroundImage = Image.FromFile(Pfad & "/Bilder/Prozentrahmen.jpg")
         Textaufgaben_laden()
         Kommentare_laden()
         Aufforderungen_PZ_laden()
@@ -1327,8 +1327,8 @@ Public Class Rechenblatt_P
                             x = "w_1"
                         End If
                     End If
-                    Spielfiguren(1) = Image.FromFile(Pfad & "\Bilder\" & x & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "\Bilder\_" & x & ".jpg")
+                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & x & ".jpg")
+                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/_" & x & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then
                         x = Spielerliste(2, 0)
@@ -1339,8 +1339,8 @@ Public Class Rechenblatt_P
                             x = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Image.FromFile(Pfad & "\Bilder\" & x & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "\Bilder\_" & x & ".jpg")
+                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & x & ".jpg")
+                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/_" & x & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then
                         x = Spielerliste(3, 0)
@@ -1351,8 +1351,8 @@ Public Class Rechenblatt_P
                             x = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Image.FromFile(Pfad & "\Bilder\" & x & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "\Bilder\_" & x & ".jpg")
+                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & x & ".jpg")
+                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/_" & x & ".jpg")
             End Select
         Next Z
     End Sub

@@ -75,7 +75,7 @@ Public Class Rechenblatt_Z
 
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Pfad = Menue_PZ.Pfad
-        pb_Aufgabe.BackgroundImage = Image.FromFile(Pfad & "\Bilder\Zinsrahmen.jpg")
+        pb_Aufgabe.BackgroundImage = Image.FromFile(Pfad & "/Bilder/Zinsrahmen.jpg")
         Kommentare_laden()
         Aufforderungen_PZ_laden()
         Textaufgaben_laden()
@@ -1651,8 +1651,8 @@ Public Class Rechenblatt_Z
                             Name = "w_1"
                         End If
                     End If
-                    Spielfiguren(1) = Image.FromFile(Pfad & "\Bilder\" & Name & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "\Bilder\_" & Name & ".jpg")  'für Pokal mit Titel!
+                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & Name & ".jpg")
+                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/_" & Name & ".jpg")  'für Pokal mit Titel!
                 Case 2
                     If Not Eigene_Wahl Then
                         Name = Spielerliste(2, 0)
@@ -1663,8 +1663,8 @@ Public Class Rechenblatt_Z
                             Name = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Image.FromFile(Pfad & "\Bilder\" & Name & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "\Bilder\_" & Name & ".jpg")
+                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & Name & ".jpg")
+                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/_" & Name & ".jpg")
                 Case 3
                     If Not Eigene_Wahl Then
                         Name = Spielerliste(3, 0)
@@ -1675,8 +1675,8 @@ Public Class Rechenblatt_Z
                             Name = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Image.FromFile(Pfad & "\Bilder\" & Name & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "\Bilder\_" & Name & ".jpg")
+                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & Name & ".jpg")
+                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/_" & Name & ".jpg")
             End Select
         Next
     End Sub

@@ -154,13 +154,13 @@ Partial Public Class Spielbrett
         Dim Zaehler As Short
         ' FromFile keeps each file locked while its image is alive, and it throws if a file under
         ' Pfad\Bilder is missing.
-        Spielfiguren(7) = Bitmap.FromFile(Pfad & "\Bilder\Spieler_im_Loch.jpg")
-        Spielfiguren(8) = Bitmap.FromFile(Pfad & "\Bilder\Bruecke.jpg")
-        Spielfiguren(9) = Bitmap.FromFile(Pfad & "\Bilder\_Loch.jpg")
+        Spielfiguren(7) = Bitmap.FromFile(Pfad & "/Bilder/Spieler_im_Loch.jpg")
+        Spielfiguren(8) = Bitmap.FromFile(Pfad & "/Bilder/Bruecke.jpg")
+        Spielfiguren(9) = Bitmap.FromFile(Pfad & "/Bilder/_Loch.jpg")
         ' Column 1 holds Wuerfel_n and column 2 holds Wuerfel_Dn, for n from 1 to 8.
         For Zaehler = 1 To 8
-            Wuerfel(Zaehler, 1) = Bitmap.FromFile(Pfad & "\Bilder\Wuerfel_" & CStr(Zaehler) & ".jpg")
-            Wuerfel(Zaehler, 2) = Bitmap.FromFile(Pfad & "\Bilder\Wuerfel_D" & CStr(Zaehler) & ".jpg")
+            Wuerfel(Zaehler, 1) = Bitmap.FromFile(Pfad & "/Bilder/Wuerfel_" & CStr(Zaehler) & ".jpg")
+            Wuerfel(Zaehler, 2) = Bitmap.FromFile(Pfad & "/Bilder/Wuerfel_D" & CStr(Zaehler) & ".jpg")
         Next
         ' One Bitmap instance is shared by all twenty hole boxes, and another by all eight event
         ' fields below, so disposing either affects every box that shows it.
@@ -185,7 +185,7 @@ Partial Public Class Spielbrett
         pb_Sperre_18.Image = Loch
         pb_Sperre_19.Image = Loch
         pb_Sperre_20.Image = Loch
-        Ereignisfeld = Bitmap.FromFile(Pfad & "\Bilder\Ereignisfeld.jpg")
+        Ereignisfeld = Bitmap.FromFile(Pfad & "/Bilder/Ereignisfeld.jpg")
         pb_Ereignisfeld_1.Image = Ereignisfeld
         pb_Ereignisfeld_2.Image = Ereignisfeld
         pb_Ereignisfeld_3.Image = Ereignisfeld

@@ -503,9 +503,9 @@ Partial Public Class Spielbrett
                 If Wuerfelton = True Then
                     ' Any value other than "m" plays the second sound.
                     If Spielerliste(aktiver_Spieler, 1) = "m" Then
-                        My.Computer.Audio.Play(Pfad & "\Sound\Loch_Hilfe_m.wav", AudioPlayMode.Background)
+                        My.Computer.Audio.Play(Pfad & "\sound\Loch_Hilfe_m.wav", AudioPlayMode.Background)
                     Else
-                        My.Computer.Audio.Play(Pfad & "\Sound\Loch_Hilfe_w.wav", AudioPlayMode.Background)
+                        My.Computer.Audio.Play(Pfad & "\sound\Loch_Hilfe_w.wav", AudioPlayMode.Background)
                     End If
                 End If
                 Loch_verschieben()

@@ -20,18 +20,18 @@ Partial Public Class Spielbrett
                     If Eigene_Wahl = False Then hilf_pfad = Spielerliste(1, 0) Else If Spielerliste(1, 1) = "m" Then hilf_pfad = "m_1" Else hilf_pfad = "w_1"
                     ' Bitmap.FromFile throws if a file is missing, and then the later players stay
                     ' unloaded.
-                    Spielfiguren(1) = CType(Bitmap.FromFile(Pfad & "\Bilder\" & hilf_pfad & ".jpg"), Bitmap)
+                    Spielfiguren(1) = CType(Bitmap.FromFile(Pfad & "/Bilder/" & hilf_pfad & ".jpg"), Bitmap)
                     ' A player's second picture sits at the player number plus 3, so player 1 uses
                     ' 1 and 4 and player 3 uses 3 and 6.
-                    Spielfiguren(4) = CType(Bitmap.FromFile(Pfad & "\Bilder\_" & hilf_pfad & ".jpg"), Bitmap)
+                    Spielfiguren(4) = CType(Bitmap.FromFile(Pfad & "/Bilder/_" & hilf_pfad & ".jpg"), Bitmap)
                 Case 2
                     If Eigene_Wahl = False Then hilf_pfad = Spielerliste(2, 0) Else If Spielerliste(2, 1) = "m" Then hilf_pfad = "m_2" Else hilf_pfad = "w_2"
-                    Spielfiguren(2) = CType(Bitmap.FromFile(Pfad & "\Bilder\" & hilf_pfad & ".jpg"), Bitmap)
-                    Spielfiguren(5) = CType(Bitmap.FromFile(Pfad & "\Bilder\_" & hilf_pfad & ".jpg"), Bitmap)
+                    Spielfiguren(2) = CType(Bitmap.FromFile(Pfad & "/Bilder/" & hilf_pfad & ".jpg"), Bitmap)
+                    Spielfiguren(5) = CType(Bitmap.FromFile(Pfad & "/Bilder/_" & hilf_pfad & ".jpg"), Bitmap)
                 Case 3
                     If Eigene_Wahl = False Then hilf_pfad = Spielerliste(3, 0) Else If Spielerliste(3, 1) = "m" Then hilf_pfad = "m_3" Else hilf_pfad = "w_3"
-                    Spielfiguren(3) = CType(Bitmap.FromFile(Pfad & "\Bilder\" & hilf_pfad & ".jpg"), Bitmap)
-                    Spielfiguren(6) = CType(Bitmap.FromFile(Pfad & "\Bilder\_" & hilf_pfad & ".jpg"), Bitmap)
+                    Spielfiguren(3) = CType(Bitmap.FromFile(Pfad & "/Bilder/" & hilf_pfad & ".jpg"), Bitmap)
+                    Spielfiguren(6) = CType(Bitmap.FromFile(Pfad & "/Bilder/_" & hilf_pfad & ".jpg"), Bitmap)
             End Select
         Next i
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class Spielbrett
         ' parameter Sounddatei hides the field of the same name, which stays unchanged here.
         Soundzeit = Zeit
         ' Pfadname starts with a backslash because Sprechen puts Pfad in front of it.
-        Pfadname = "\Sound\" & Sounddatei & ".wav"
+        Pfadname = "\sound\" & Sounddatei & ".wav"
         Sprechen()
     End Sub
 
