@@ -400,14 +400,15 @@ Public Class Auswertung
         End If
     End Sub
     ''' <summary>
-    ''' Closes this form and the worksheets, then shows Menue_PZ again.
+    ''' Closes this form and the worksheets and shows Menue_PZ anew. The new Menue_PZ opens before
+    ''' the worksheets close, so the program keeps an open window and does not end.
     ''' </summary>
     Sub Beenden()
         Me.Close()
         Menue_PZ.Close()
+        Menue_PZ.Show()
         Rechenblatt_P.Close()
         Rechenblatt_Z.Close()
-        Menue_PZ.Show()
     End Sub
 
     Private Sub bn_Neues_Spiel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Neues_Spiel.Click

@@ -1,0 +1,156 @@
+Imports System.Collections.Concurrent
+Imports System.IO
+Imports System.Linq
+Imports System.Threading
+Imports WindowsApplication1.My
+
+''' <summary>
+''' Führt die Schritte der Tests auf einem einzigen Fenster-Thread aus, wie das Programm selbst,
+''' im Projektordner mit den Daten (Bilder, sound, Texte, Hilfe, Anweisungen).
+''' </summary>
+Public Module Ui
+    Private ReadOnly Auftraege As New BlockingCollection(Of Action)
+    Private Faden As Thread
+
+    Sub Run(Schritt As Action)
+        SyncLock Auftraege
+            If Faden Is Nothing Then
+                Dim Wurzel = AppDomain.CurrentDomain.BaseDirectory
+                Do Until Directory.Exists(Path.Combine(Wurzel, "Bilder"))
+                    Wurzel = Directory.GetParent(Wurzel.TrimEnd("/"c)).FullName
+                Loop
+                Directory.SetCurrentDirectory(Wurzel)
+                Faden = New Thread(Sub()
+                                       For Each a In Auftraege.GetConsumingEnumerable()
+                                           a()
+                                       Next
+                                   End Sub) With {.IsBackground = True}
+                Faden.SetApartmentState(ApartmentState.STA)
+                Faden.Start()
+            End If
+        End SyncLock
+        Dim Fehler As Exception = Nothing
+        Dim Fertig As New ManualResetEventSlim
+        Auftraege.Add(Sub()
+                          Try
+                              Schritt()
+                          Catch ex As Exception
+                              Fehler = ex
+                          End Try
+                          Fertig.Set()
+                      End Sub)
+        Fertig.Wait()
+        If Fehler IsNot Nothing Then Throw New Exception(Fehler.ToString(), Fehler)
+    End Sub
+
+    ''' <summary>Lässt die Fenster arbeiten, bis die Bedingung gilt (höchstens Sekunden lang).</summary>
+    Function Warten(Bedingung As Func(Of Boolean), Optional Sekunden As Integer = 20) As Boolean
+        Dim Uhr = Stopwatch.StartNew()
+        Do Until Bedingung()
+            If Uhr.Elapsed.TotalSeconds > Sekunden Then Return False
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+        Return True
+    End Function
+
+    Sub Pause(Millisekunden As Integer)
+        Dim Uhr = Stopwatch.StartNew()
+        Warten(Function() Uhr.ElapsedMilliseconds >= Millisekunden)
+    End Sub
+
+    ''' <summary>Schließt alle Fenster; die Standardinstanzen entstehen danach neu.</summary>
+    Sub Neustart()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Dispose()
+        Next
+        With MyProject.Forms
+            .Menue_PZ = Nothing : .Auswertung = Nothing : .Hilfe_PZ = Nothing : .Lernspielhilfe = Nothing
+            .Rechenblatt_P = Nothing : .Rechenblatt_Z = Nothing : .Spielbrett = Nothing
+        End With
+    End Sub
+
+    ''' <summary>Startet das Hauptfenster wie das Programm, mit kurzen Pausen im Vorspann.</summary>
+    Function Hauptfenster() As Menue_PZ
+        Neustart()
+        Dim m = MyProject.Forms.Menue_PZ
+        m.Timer_Start.Interval = 10 : m.Timer_Startbild.Interval = 10 : m.Timer1.Interval = 10
+        m.Show()
+        Assert.True(Warten(Function() m.gb_Spieler_Bild.Visible))
+        Return m
+    End Function
+
+    ''' <summary>Führt den Schritt aus und schließt die Meldung, die er zeigt; gibt ihren Text zurück.</summary>
+    Function Meldung(Schritt As Action) As String
+        Dim Text As String = Nothing
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
+                                     If f.GetType().Name = "MessageBoxForm" Then
+                                         Text = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                                         f.Close()
+                                     End If
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Schritt()
+        Warten(Function() Text IsNot Nothing, 5)
+        Uhr.Dispose()
+        Return Text
+    End Function
+End Module
+
+''' <summary>Bedienschritte, wie ein Spieler sie mit der Maus macht.</summary>
+Public Module Bedienung
+    Private Const Alle = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+
+    ''' <summary>Klick auf ein Bild oder ein Beschriftungsfeld.</summary>
+    Sub Klick(Ziel As Control)
+        GetType(Control).GetMethod("OnClick", Alle).Invoke(Ziel, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Liest einen Wert, den das Fenster für sich hält.</summary>
+    Function Feld(Of T)(Fenster As Object, Name As String) As T
+        Return CType(Fenster.GetType().GetField(Name, Alle).GetValue(Fenster), T)
+    End Function
+
+    Sub Setzen(Fenster As Object, Name As String, Wert As Object)
+        Fenster.GetType().GetField(Name, Alle).SetValue(Fenster, Wert)
+    End Sub
+
+    ''' <summary>Wählt Spielfiguren, bestätigt mit OK und die ersten Grundeinstellungen mit OK.</summary>
+    Sub Spieler_waehlen(m As Menue_PZ, Aufgaben As Integer, ParamArray Figuren As PictureBox())
+        For Each f In Figuren
+            Klick(f)
+        Next
+        m.bn_Spielerzahl_Bild.PerformClick()
+        m.nd_Aufgabenzahl.Value = Aufgaben
+        m.bn_Grundeinstellungen_OK.PerformClick()
+    End Sub
+
+    ''' <summary>Lernspiel > Prozentrechnung > Gesuchte Größe, OK und "ja" beim Start.</summary>
+    Sub Prozentrechnung_starten(m As Menue_PZ)
+        m.GesuchteGrößeToolStripMenuItem.PerformClick()
+        m.bn_Einstellung.PerformClick()
+        m.bn_LSP_Start.PerformClick()
+    End Sub
+
+    ''' <summary>Trägt die Lösung der gestellten Prozentaufgabe ein und klickt OK.</summary>
+    Sub Prozent_loesen(b As Rechenblatt_P, Optional Richtig As Boolean = True)
+        Dim Wert = If(Richtig, Feld(Of Double)(b, "Loesung1"), Feld(Of Double)(b, "Loesung1") + 1)
+        Prozent_eingeben(b, CStr(Wert))
+    End Sub
+
+    Sub Prozent_eingeben(b As Rechenblatt_P, Eingabe As String)
+        If b.tb_Antwort.Visible Then
+            b.tb_Antwort.Text = Eingabe
+        Else
+            Select Case Feld(Of Short)(b, "RechenartTemp")
+                Case 10 : b.tb_Prozentwert.Text = Eingabe
+                Case 11 : b.tb_Grundwert.Text = Eingabe
+                Case 12 : b.tb_Prozentsatz.Text = Eingabe
+            End Select
+        End If
+        b.bn_Loesung.PerformClick()
+    End Sub
+End Module
