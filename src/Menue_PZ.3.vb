@@ -149,6 +149,7 @@ Partial Public Class Menue_PZ
         gb_Start.Visible = False
         Menue_aktivieren()
         If rb_Start_ja.Checked = True Then
+            Dateiname = gb_Einstellungen.Text
             If Zeitgrenze = True Then
                 zeitwahl()
             Else
@@ -227,6 +228,7 @@ Partial Public Class Menue_PZ
         If S_Zaehler = Spielerzahl Then
             gb_Spieler.Visible = False
             unsichtbar1()
+            Spieler_festlegen()
             Spielfiguren_laden()
             ' The counter is reset so that a later re-registration starts again at the first
             ' player.
@@ -258,6 +260,7 @@ Partial Public Class Menue_PZ
         Zeit = Convert.ToInt16(nd_Zeitwahl.Value)
         ' The input is reset to 1 after reading, so the next timed run starts from one again.
         Menue_aktivieren() : nd_Zeitwahl.Value = 1 : gb_Zeit.Visible = False
+        Dateiname = gb_Einstellungen.Text
         If gb_Einstellungen.Text = "Prozentrechnung" Then
             Zum_Rechenblatt_Prozent()
         Else
