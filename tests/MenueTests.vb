@@ -235,9 +235,14 @@ Public Class MenueTests
                    Stelle = New Drawing.Point(Schirm.X - m.Left, Schirm.Y - m.Top)
                    Ui.Neustart()
                End Sub)
+        Dim Vorher = Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10))
         Dim Programm = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """") With {.UseShellExecute = False, .RedirectStandardError = True})
         Try
-            Dim Fenster = Befehl("xdotool", "search --sync --name ""Prozent- und Zinsrechnung""").Split(ChrW(10))(0)
+            Dim Fenster As String = Nothing
+            Do While Fenster Is Nothing AndAlso Not Programm.HasExited
+                Threading.Thread.Sleep(500)
+                Fenster = Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10)).Except(Vorher).FirstOrDefault()
+            Loop
             Threading.Thread.Sleep(1000)
             Befehl("xdotool", $"mousemove --window {Fenster} {Stelle.X} {Stelle.Y} click 1")
             Assert.True(Programm.WaitForExit(10000))
