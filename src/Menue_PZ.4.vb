@@ -11,7 +11,7 @@ Partial Public Class Menue_PZ
         Dim Max_Zaehler As Short = CShort(Auswahl_Zeit(0))
         For i As Short = 1 To Max_Zaehler
             Select Case Auswahl_Zeit(i)
-                Case CStr(Tage_Zinsjahr)
+                Case "360", "365"
                     CheckBox5.Checked = True
                 Case "12"
                     CheckBox6.Checked = True
@@ -94,9 +94,8 @@ Partial Public Class Menue_PZ
             CheckBox5.Checked = True
         End If
         If CheckBox5.Checked = True Then
-            ' Stores the current year length, "360" or "365", rather than a fixed code.
-            ' Auswahl_Zeit_herstellen only recognises this entry while Tage_Zinsjahr still has the
-            ' same value.
+            ' Stores the current year length, "360" or "365", as the code for days. Readers take
+            ' either value as days, and Rechenblatt_Z uses the year length in force when it starts.
             Auswahl_Zeit(nr) = CStr(Tage_Zinsjahr)
             nr += 1
         End If

@@ -118,6 +118,7 @@ Public Class Rechenblatt_Z
         Next
         For i As Short = 1 To Ende_Zeit
             Auswahl_Zeit(i) = CShort(Menue_PZ.Auswahl_Zeit(i))
+            If Auswahl_Zeit(i) <> 12 Then Auswahl_Zeit(i) = Tage_Zinsjahr
         Next
 
         'Anzahl der Tage im Zinsjahr anzeigen:
@@ -997,8 +998,8 @@ Public Class Rechenblatt_Z
                 End If
                 Loesung2 = t
                 'Definitionen: Variable t, Loesung2, Loesung1
+                lb_Benennung_Zeit.Text = "Tage"
                 If Not Textaufgaben Then
-                    lb_Benennung_Zeit.Text = "Tage"
                     Loesung1 = Tr_x   'Definition: Variablen Loesung1, Tr_x
                     tb_Zeit.ReadOnly = False
                     tb_Prozentwert.ReadOnly = False

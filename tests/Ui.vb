@@ -154,3 +154,40 @@ Public Module Bedienung
         b.bn_Loesung.PerformClick()
     End Sub
 End Module
+
+''' <summary>Schritte im Zinsblatt.</summary>
+Public Module Zinsbedienung
+    ''' <summary>Lernspiel > Zinsrechnung > Gesuchte Größe mit den Kästen, OK und "ja".</summary>
+    Sub Zinsrechnung_starten(m As Menue_PZ, ParamArray Kaesten As CheckBox())
+        m.GesuchteGrößeToolStripMenuItem1.PerformClick()
+        If Kaesten.Length > 0 Then
+            For Each k In {m.CheckBox1, m.CheckBox2, m.CheckBox3, m.CheckBox4, m.CheckBox5, m.CheckBox6}
+                k.Checked = Kaesten.Contains(k)
+            Next
+        End If
+        m.bn_Einstellung.PerformClick()
+        m.bn_LSP_Start.PerformClick()
+    End Sub
+
+    Function Antwortfeld(b As Rechenblatt_Z) As TextBox
+        If b.tb_Antwort.Visible Then Return b.tb_Antwort
+        If Feld(Of Short)(b, "Nr_Durchlauf") = 1 Then Return b.tb_Prozentwert
+        Select Case Feld(Of Short)(b, "RechenartTemp")
+            Case 20 : Return b.tb_Zinsen
+            Case 21 : Return b.tb_Grundwert
+            Case 22 : Return b.tb_Prozentsatz
+            Case Else : Return b.tb_Zeit
+        End Select
+    End Function
+
+    Sub Zins_eingeben(b As Rechenblatt_Z, Eingabe As String)
+        Antwortfeld(b).Text = Eingabe
+        b.bn_Loesung.PerformClick()
+    End Sub
+
+    ''' <summary>Löst die Aufgabe ganz: erst den Jahreszins, dann die gesuchte Größe.</summary>
+    Sub Zins_loesen(b As Rechenblatt_Z)
+        If Not b.tb_Antwort.Visible Then Zins_eingeben(b, CStr(Feld(Of Double)(b, "Loesung1")))
+        Zins_eingeben(b, CStr(Feld(Of Double)(b, "Loesung2")))
+    End Sub
+End Module
