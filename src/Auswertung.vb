@@ -82,6 +82,7 @@ Public Class Auswertung
             AZ_Spieler = Menue_PZ.AZ_Spieler
         End If
         Musik = Menue_PZ.Musik
+        Textaufgaben = Menue_PZ.Textaufgaben
 
         Grenze = Menue_PZ.moegl_Aufgaben_Minute
         Teilaufgaben = ""
@@ -1295,7 +1296,7 @@ Public Class Auswertung
     End Sub
     Sub Knoepfe_sichtbar()
         bn_Abbrechen.Enabled = True
-        bn_Weiter.Enabled = True
+        bn_Weiter.Enabled = S_Zaehler < AZ_Spieler
         bn_Neues_Spiel.Enabled = True
     End Sub
 
@@ -1324,9 +1325,10 @@ Public Class Auswertung
         ' Same switch to the solution set as when printing. Datei_speichern writes synchronously
         ' before S_Zaehler is restored.
         S_Zaehler = 2
-        ' The suggested file name for the solutions gets "_LSG" appended.
+        ' The suggested file name for the solutions gets "_LSG" appended, for this save only.
         Dateiname = Dateiname & "_LSG"
         Datei_speichern()
+        Dateiname = Menue_PZ.Dateiname
         S_Zaehler = 1
         Auswertung_anzeigen()
 

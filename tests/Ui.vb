@@ -191,3 +191,67 @@ Public Module Zinsbedienung
         Zins_eingeben(b, CStr(Feld(Of Double)(b, "Loesung2")))
     End Sub
 End Module
+
+''' <summary>Dialoge (Druck, Vorschau, Speichern), die ein Schritt öffnet.</summary>
+Public Module Dialoge
+    ''' <summary>Führt den Schritt aus und bedient den ersten Dialog, den er zeigt.</summary>
+    Function Im_Dialog(Schritt As Action, Bedienen As Action(Of Form)) As Boolean
+        Dim Gesehen = False
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                                 If f IsNot Nothing Then
+                                     Uhr.Stop()
+                                     Gesehen = True
+                                     Bedienen(f)
+                                 End If
+                             End Sub
+        Uhr.Start()
+        Schritt()
+        Uhr.Dispose()
+        Return Gesehen
+    End Function
+
+    Function Alle(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(Alle(k)))
+    End Function
+
+    Sub Knopf(f As Form, Text As String)
+        Alle(f).OfType(Of Button)().First(Function(b) b.Text = Text).PerformClick()
+    End Sub
+
+    ''' <summary>Speichert im Dialog unter Pfad und gibt den vorgeschlagenen Namen zurück.</summary>
+    Function Speichern_unter(Schritt As Action, Pfad As String) As String
+        Dim Vorschlag As String = Nothing
+        Assert.True(Im_Dialog(Schritt, Sub(f)
+                                           Dim Name = Alle(f).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown AndAlso c.GetType() Is GetType(ComboBox))
+                                           Vorschlag = Name.Text
+                                           Name.Text = Pfad
+                                           Knopf(f, "Save")
+                                       End Sub))
+        Return Vorschlag
+    End Function
+
+    ReadOnly Property PDF_Ordner As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    ''' <summary>Druckt mit OK im Druckdialog und wartet auf die neue PDF-Datei des PDF-Druckers.</summary>
+    Function Drucken(Schritt As Action) As String
+        Dim Vorher = If(IO.Directory.Exists(PDF_Ordner), IO.Directory.GetFiles(PDF_Ordner), {})
+        Assert.True(Im_Dialog(Schritt, Sub(f) Knopf(f, "OK")))
+        Dim Neu As String = Nothing
+        Ui.Warten(Function()
+                      Neu = If(IO.Directory.Exists(PDF_Ordner), IO.Directory.GetFiles(PDF_Ordner, "*.pdf").Except(Vorher).FirstOrDefault(), Nothing)
+                      Return Neu IsNot Nothing AndAlso New IO.FileInfo(Neu).Length > 0
+                  End Function, 60)
+        Assert.NotNull(Neu)
+        ' Der PDF-Drucker schreibt die Datei nach und nach; fertig ist sie, wenn CUPS keinen Auftrag mehr hat.
+        Ui.Warten(Function()
+                      Dim p = Process.Start(New ProcessStartInfo("lpstat", "-o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                      Dim Auftraege = p.StandardOutput.ReadToEnd()
+                      p.WaitForExit()
+                      Return Auftraege.Trim() = ""
+                  End Function, 60)
+        Ui.Pause(500)
+        Return Neu
+    End Function
+End Module
