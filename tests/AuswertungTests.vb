@@ -96,11 +96,11 @@ Public Class AuswertungTests
                    a.bn_Titel_Arbeitsblatt.PerformClick()
                    Dim Saetze As New List(Of Short)
                    AddHandler a.PD_Drucken.PrintPage, Sub(s, e) Saetze.Add(Feld(Of Short)(a, "S_Zaehler"))
-                   Assert.True(Im_Dialog(Sub() a.VorschauToolStripMenuItem.PerformClick(), Sub(f) f.Close()))
+                   Assert.True(Im_Dialog(Sub() a.VorschauToolStripMenuItem.PerformClick(), Sub(f) Schliessen(f, Saetze)))
                    Assert.Equal({1S}, Saetze)
                    Assert.Contains("Bearbeite bitte folgende Aufgaben:", Feld(Of String)(a, "Ausdruck"))
                    Saetze.Clear()
-                   Assert.True(Im_Dialog(Sub() a.VorschauLoesungenToolStripMenuItem.PerformClick(), Sub(f) f.Close()))
+                   Assert.True(Im_Dialog(Sub() a.VorschauLoesungenToolStripMenuItem.PerformClick(), Sub(f) Schliessen(f, Saetze)))
                    Assert.Equal({2S}, Saetze)
                End Sub)
     End Sub
@@ -150,6 +150,12 @@ Public Class AuswertungTests
                    Dim h = MyProject.Forms.Lernspielhilfe
                    Assert.Contains("Hilfe zu: Startfenster", PDF_Text(Drucken(Sub() h.bn_Drucken.PerformClick())))
                End Sub)
+    End Sub
+
+    ''' <summary>Schließt die Vorschau, sobald sie ihre Seiten gezeichnet hat.</summary>
+    Private Shared Sub Schliessen(Vorschau As Form, Seiten As List(Of Short))
+        Ui.Warten(Function() Seiten.Count > 0, 10)
+        Vorschau.Close()
     End Sub
 
     Private Shared Function PDF_Text(Datei As String) As String

@@ -236,17 +236,17 @@ Public Class MenueTests
                    Ui.Neustart()
                End Sub)
         Dim Vorher = Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10))
-        Dim Programm = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Dim Programm = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """") With {.UseShellExecute = False})
         Try
-            Dim Fenster As String = Nothing
-            Do While Fenster Is Nothing AndAlso Not Programm.HasExited
-                Threading.Thread.Sleep(500)
-                Fenster = Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10)).Except(Vorher).FirstOrDefault()
+            ' Klickt, bis das Programm endet: das Fenster kann beim Start noch einmal neu entstehen.
+            Dim Uhr = Stopwatch.StartNew()
+            Do Until Programm.WaitForExit(1500) OrElse Uhr.Elapsed.TotalSeconds > 40
+                For Each Fenster In Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10)).Except(Vorher)
+                    Befehl("xdotool", $"windowraise {Fenster} mousemove --window {Fenster} 1 1 sleep 0.2 mousemove --window {Fenster} {Stelle.X} {Stelle.Y} sleep 0.2 click 1")
+                Next
             Loop
-            Threading.Thread.Sleep(1000)
-            Befehl("xdotool", $"mousemove --window {Fenster} {Stelle.X} {Stelle.Y} click 1")
-            Assert.True(Programm.WaitForExit(10000))
-            Assert.True(Programm.ExitCode = 0, Programm.StandardError.ReadToEnd())
+            Assert.True(Programm.HasExited)
+            Assert.Equal(0, Programm.ExitCode)
         Finally
             If Not Programm.HasExited Then Programm.Kill()
         End Try

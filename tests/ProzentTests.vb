@@ -147,7 +147,7 @@ Public Class ProzentTests
                        Dim Werte = Stelle(b.lb_Aufgabe.Text)
                        Dim Faktor = If(Fall.EndsWith("+"), 100 + Werte(1), If(Fall.EndsWith("-"), 100 - Werte(1), Werte(1)))
                        If Fall.Contains("MwSt") Then Assert.Equal(19.0, Werte(1))
-                       Assert.Equal(Werte(0) * Faktor / 100, Feld(Of Double)(b, "Loesung1"), 1)
+                       Assert.InRange(Werte(0) * Faktor / 100 - Feld(Of Double)(b, "Loesung1"), -0.01, 0.01)
                        Assert.False(b.lb_Aufgabe.Text.EndsWith("+") Or b.lb_Aufgabe.Text.EndsWith("-") Or b.lb_Aufgabe.Text.EndsWith("19"))
                    Next
                End Sub)

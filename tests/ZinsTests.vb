@@ -22,9 +22,9 @@ Public Class ZinsTests
                    Assert.Equal("Tage", b.lb_Benennung_Zeit.Text)
                    Zins_eingeben(b, "viel")
                    Assert.Equal(IO.File.ReadAllText("Texte/Aufforderung_4.txt"), b.lb_Aufforderung.Text)
-                   Zins_eingeben(b, CStr(Math.Round(K * p / 100, 2)))
+                   Zins_eingeben(b, CStr(Int(K * p + 0.5) / 100))
                    Assert.StartsWith("Richtig, lieber Mr. Big, berechne jetzt die Zinsen", b.lb_Aufforderung.Text)
-                   Zins_eingeben(b, CStr(Math.Round(K * p * t / 36000, 2)))
+                   Zins_eingeben(b, CStr(Int(K * p * t / 360 + 0.5) / 100))
                    Assert.StartsWith("Richtig Mr. Big", b.lb_Aufforderung.Text)
                    b.bn_Naechste_A.PerformClick()
                    Assert.Equal(2S, b.S_Zaehler)
@@ -59,7 +59,7 @@ Public Class ZinsTests
                    For i = 1 To 3
                        Assert.Equal("Tage", b.lb_Benennung_Zeit.Text)
                        Dim K = Zahl(b.tb_Grundwert), p = Zahl(b.tb_Prozentsatz), t = Zahl(b.tb_Zeit)
-                       Assert.Equal(Math.Round(K * p * t / 36500, 2), Feld(Of Double)(b, "Loesung2"), 2)
+                       Assert.InRange(K * p * t / 36500 - Feld(Of Double)(b, "Loesung2"), -0.0051, 0.0051)
                        Zins_loesen(b)
                        b.bn_Naechste_A.PerformClick()
                    Next
@@ -74,7 +74,7 @@ Public Class ZinsTests
                        Assert.StartsWith("Monat", b.lb_Benennung_Zeit.Text)
                        Dim p = Zahl(b.tb_Prozentsatz), Z = Zahl(b.tb_Zinsen), t = Zahl(b.tb_Zeit)
                        Assert.InRange(t, 1, 12)
-                       Assert.Equal(Z * 1200 / (p * t), Feld(Of Double)(b, "Loesung2"), 1)
+                       Assert.InRange(Z * 1200 / (p * t) - Feld(Of Double)(b, "Loesung2"), -0.0051, 0.0051)
                        Zins_loesen(b)
                        b.bn_Naechste_A.PerformClick()
                    Next
