@@ -163,10 +163,9 @@ Public Class Rechenblatt_P
         Bildzaehler = 1
 
         If Brettspiel Then
-            ' Board game: one task per turn, after which control passes to Spielbrett through
-            ' Brettspiel_starten. A_Zaehler and S_Zaehler are not set here and keep the values the
-            ' form already holds.
-            Anzahl_Aufgaben = 1
+            ' Board game: Spielbrett.zur_Frage has set Anzahl_Aufgaben (one task per hole),
+            ' A_Zaehler and S_Zaehler; after the tasks control passes back to Spielbrett through
+            ' Brettspiel_starten.
         Else
             If Zeitgrenze Then
                 ' In this mode the time limit, not a task count, ends the game (see Spiel_vorbei).
@@ -1289,8 +1288,8 @@ Public Class Rechenblatt_P
     End Sub
     Sub Brettspiel_starten()
         Dim Versuch_beendet As Boolean = False
-        ' Anzahl_Aufgaben is 1 in board-game mode, so the turn counts as solved only if that task
-        ' was answered correctly. The solved counts move into geloest_save and are cleared.
+        ' The turn counts as solved only if all Anzahl_Aufgaben tasks of this visit were answered
+        ' correctly. The solved counts move into geloest_save and are cleared.
         If geloest_Brettspiel = Anzahl_Aufgaben Then Versuch_beendet = True
         For Spielerzaehler As Short = 1 To 3
             geloest_save(Spielerzaehler) += geloest(Spielerzaehler)

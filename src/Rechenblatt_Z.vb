@@ -175,9 +175,8 @@ Public Class Rechenblatt_Z
         'std. Einstellung: 
         'Spielerzähler, Aufgabenzähler, Tabellenzähler auf 1:
         If Brettspiel Then
-            ' In board-game mode one task is posed per visit. A_Zaehler and S_Zaehler are not
-            ' reset, so they keep the values they had before the form was shown.
-            Anzahl_Aufgaben = 1
+            ' In board-game mode Spielbrett.zur_Frage has set Anzahl_Aufgaben (one task per hole),
+            ' A_Zaehler and S_Zaehler before the form was shown.
         Else
             If Zeitgrenze Then
                 ' With a time limit the round ends only when time runs out. The large count just

@@ -192,9 +192,9 @@ Partial Public Class Spielbrett
         Dim Feldzaehler As Short
         Dim Zielfeld As Short = 0
 
-        ' Scans from field 1 upward and returns the first field that is not occupied, not a pit
+        ' Scans from Nummer downward and returns the first field that is not occupied, not a pit
         ' and not marked "e". Returns 0 if there is none.
-        For Feldzaehler = 1 To 55
+        For Feldzaehler = Nummer To 1 Step -1
             If Platznummern(Feldzaehler, 3) <> "besetzt" Then
                 If Platznummern(Feldzaehler, 0) <> "s" Then
                     If Platznummern(Feldzaehler, 0) <> "e" Then
@@ -281,8 +281,9 @@ Partial Public Class Spielbrett
                 Figur_ziehen()
             End If
         Else
-            ' Also taken after a throw-out event ("5"), even though rausgeworfen is then True.
-            If Not rausgeworfen Or Aufgabe = "5" Then 'Spieler landet auf der Erde oder Befehl = 5
+            ' A player thrown back to the start (event "5" or another piece) takes the Else branch:
+            ' bn_Ja_Click has already passed the turn on.
+            If Not rausgeworfen Then 'Spieler landet auf der Erde
                 If Aufgabe = "1" Then 'feld vor
                     ' Takes the roll back off Zugende so the backward search starts two fields
                     ' before the starting field. Example: start 20, roll 4 gives Zugende 24, then
@@ -397,7 +398,7 @@ Partial Public Class Spielbrett
             Anrede_festlegen(aktiver_Spieler)
             lb_Aufforderung.Text = Anweisungen_Brettspiel(13) & Anrede & Spielerliste(aktiver_Spieler, 0) & ". "
             Aufforderung_sprechen("Brettspiel_12", 2211)
-            Augenzahl = 0
+            Augenzahl = 0 : Aufgabe = ""
             Spieler_wechseln()
             Anrede_festlegen(aktiver_Spieler)
             lb_Anw = lb_Aufforderung
@@ -434,7 +435,7 @@ Partial Public Class Spielbrett
                 gb_Entscheidung.Visible = True
                 bn_Ja.Select()
             Else  'Felder frei
-                Ereignis_gewesen = False
+                Ereignis_gewesen = False : Aufgabe = ""
                 Figur_ziehen()
 
             End If
