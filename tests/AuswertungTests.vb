@@ -2,10 +2,6 @@ Imports WindowsApplication1.My
 
 ''' <summary>Die Auswertung am Ende der Übungen und das Drucken (Vorschau, Drucker, Datei).</summary>
 Public Class AuswertungTests
-    Private Shared Function Text(Datei As String) As String
-        Return IO.File.ReadAllText("Texte/" & Datei & ".txt")
-    End Function
-
     ''' <summary>Spielt alle Aufgaben mit einem Lösungsversuch; Richtig(Spieler, Aufgabe) entscheidet.</summary>
     Private Shared Function Auswertung_nach(Aufgaben As Integer, Figuren As Func(Of Menue_PZ, PictureBox()), Richtig As Func(Of Integer, Integer, Boolean), Optional Einstellen As Action(Of Menue_PZ) = Nothing) As Auswertung
         Dim m = Ui.Hauptfenster()
@@ -38,7 +34,7 @@ Public Class AuswertungTests
                    Dim a = Auswertung_nach(5, Function(m) {m.pb_m_2, m.pb_w_3}, Function(s, n) s = 1 Or n <= 3)
                    Assert.StartsWith("Lieber Mr. Big,", a.lb_Auswertung.Text)
                    Assert.EndsWith("das sind 100 Prozent.", a.lb_Auswertung.Text)
-                   Assert.Equal(Text("Auswertung_2"), a.lb_Note.Text)
+                   Assert.Equal(Texte("Auswertung_2"), a.lb_Note.Text)
                    Assert.True(a.bn_Weiter.Enabled)
                    a.bn_Weiter.PerformClick()
                    Assert.True(a.pb_Lob_bn.Visible And Not a.bn_Weiter.Visible)
@@ -46,7 +42,7 @@ Public Class AuswertungTests
                    Klick(a.pb_Lob_bn)
                    Assert.StartsWith("Liebe Gripsy,", a.lb_Auswertung.Text)
                    Assert.EndsWith("das sind 60 Prozent.", a.lb_Auswertung.Text)
-                   Assert.Equal(Text("Auswertung_4"), a.lb_Note.Text)
+                   Assert.Equal(Texte("Auswertung_4"), a.lb_Note.Text)
                    Assert.False(a.bn_Weiter.Enabled)
                    Assert.True(a.bn_Neues_Spiel.Visible)
                End Sub)
@@ -58,7 +54,7 @@ Public Class AuswertungTests
         Ui.Run(Sub()
                    Dim a = Auswertung_nach(4, Function(m) {m.pb_m_2}, Function(s, n) True, Sub(m) Klick(m.lb_Textaufgaben))
                    Assert.EndsWith("weniger als 5 Textaufgaben bearbeitet.", a.lb_Auswertung.Text)
-                   Assert.Equal(Text("Auswertung_1") & vbCr & "(5 Aufgaben)!", a.lb_Note.Text)
+                   Assert.Equal(Texte("Auswertung_1") & vbCr & "(5 Aufgaben)!", a.lb_Note.Text)
                End Sub)
     End Sub
 
@@ -159,9 +155,6 @@ Public Class AuswertungTests
     End Sub
 
     Private Shared Function PDF_Text(Datei As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("pdftotext", "-enc UTF-8 """ & Datei & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
-        Dim Inhalt = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return Inhalt
+        Return Befehl("pdftotext", "-enc UTF-8 """ & Datei & """ -")
     End Function
 End Class

@@ -194,11 +194,11 @@ Public Class MenueTests
                    Spieler_waehlen(m, 5, m.pb_m_2)
                    m.ÜberDasLernspielToolStripMenuItem.PerformClick()
                    Assert.True(m.lb_Info1.Visible And Not m.MenuStrip1.Enabled)
-                   Assert.Equal(IO.File.ReadAllText("Texte/PZ_Info_1.txt"), m.lb_Info1.Text)
+                   Assert.Equal(Texte("PZ_Info_1"), m.lb_Info1.Text)
                    Klick(m.lb_Info1)
                    Assert.True(Not m.lb_Info1.Visible And m.MenuStrip1.Enabled)
                    m.WeitereProdukteToolStripMenuItem.PerformClick()
-                   Assert.Equal(IO.File.ReadAllText("Texte/PZ_Info_2.txt"), m.lb_Info2.Text)
+                   Assert.Equal(Texte("PZ_Info_2"), m.lb_Info2.Text)
                    Klick(m.lb_Info2)
                    Assert.False(m.lb_Info2.Visible)
                End Sub)
@@ -251,11 +251,4 @@ Public Class MenueTests
             If Not Programm.HasExited Then Programm.Kill()
         End Try
     End Sub
-
-    Private Function Befehl(Datei As String, Argumente As String) As String
-        Dim p = Process.Start(New ProcessStartInfo(Datei, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim Ausgabe = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return Ausgabe.Trim()
-    End Function
 End Class

@@ -2,10 +2,6 @@ Imports WindowsApplication1.My
 
 ''' <summary>Übungen zur Prozentrechnung (Rechenblatt_P) und die Aufgabenhilfe (Hilfe_PZ).</summary>
 Public Class ProzentTests
-    Private Shared Function Text(Datei As String) As String
-        Return IO.File.ReadAllText("Texte/" & Datei & ".txt")
-    End Function
-
     ''' <summary>Startet das Blatt; Einstellen läuft vor dem Start im Hauptfenster.</summary>
     Private Shared Function Blatt(Aufgaben As Integer, Figuren As Func(Of Menue_PZ, PictureBox()), Optional Einstellen As Action(Of Menue_PZ) = Nothing) As Rechenblatt_P
         Dim m = Ui.Hauptfenster()
@@ -31,18 +27,18 @@ Public Class ProzentTests
                    Dim b = Blatt(2, Function(m) {m.pb_m_2, m.pb_w_3})
                    Assert.Equal({"Mr. Big", "Gripsy"}, {b.lb_Prof1.Text, b.lb_Prof2.Text})
                    Prozent_eingeben(b, "zwölf")
-                   Assert.Equal(Text("Aufforderung_4"), b.lb_Aufforderung.Text)
+                   Assert.Equal(Texte("Aufforderung_4"), b.lb_Aufforderung.Text)
                    Prozent_loesen(b, False)
                    Prozent_loesen(b, False)
                    Assert.True(b.bn_Loesung.Visible)
-                   Assert.StartsWith(Text("Aufforderung_3"), b.lb_Aufforderung.Text)
+                   Assert.StartsWith(Texte("Aufforderung_3"), b.lb_Aufforderung.Text)
                    Prozent_loesen(b, False)
-                   Assert.StartsWith(Text("Aufforderung_5"), b.lb_Aufforderung.Text)
+                   Assert.StartsWith(Texte("Aufforderung_5"), b.lb_Aufforderung.Text)
                    Assert.True(b.bn_Naechste_A.Visible And Not b.bn_Loesung.Visible)
                    b.bn_Naechste_A.PerformClick()
                    Assert.Equal(2S, b.S_Zaehler)
                    Prozent_loesen(b)
-                   Dim Kommentare = Enumerable.Range(1, 10).Select(Function(i) "Richtig Gripsy" & Text("Kommentar_" & i))
+                   Dim Kommentare = Enumerable.Range(1, 10).Select(Function(i) "Richtig Gripsy" & Texte("Kommentar_" & i))
                    Assert.Contains(b.lb_Aufforderung.Text, Kommentare)
                    For i = 1 To 2
                        b.bn_Naechste_A.PerformClick()
@@ -62,7 +58,7 @@ Public Class ProzentTests
                    Dim b = Blatt(5, Function(m) {m.pb_m_2}, Sub(m) Klick(m.lb_LoesungsV))
                    Prozent_loesen(b, False)
                    Assert.True(b.bn_Naechste_A.Visible And Not b.bn_Loesung.Visible)
-                   Assert.StartsWith(Text("Aufforderung_5"), b.lb_Aufforderung.Text)
+                   Assert.StartsWith(Texte("Aufforderung_5"), b.lb_Aufforderung.Text)
                End Sub)
     End Sub
 
@@ -172,7 +168,7 @@ Public Class ProzentTests
                    Rest(1) = 300
                    b.bn_Naechste_A.PerformClick()
                    Assert.True(b.bn_Naechster_Spieler.Visible)
-                   Assert.EndsWith(Text("Aufforderung_7"), b.lb_Aufforderung.Text)
+                   Assert.EndsWith(Texte("Aufforderung_7"), b.lb_Aufforderung.Text)
                    b.bn_Naechster_Spieler.PerformClick()
                    Assert.True(b.bn_Auswertung.Visible)
                    b.bn_Auswertung.PerformClick()

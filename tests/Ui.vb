@@ -83,20 +83,24 @@ Public Module Ui
     ''' <summary>Führt den Schritt aus und schließt die Meldung, die er zeigt; gibt ihren Text zurück.</summary>
     Function Meldung(Schritt As Action) As String
         Dim Text As String = Nothing
-        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-                                     If f.GetType().Name = "MessageBoxForm" Then
-                                         Text = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
-                                         f.Close()
-                                     End If
-                                 Next
-                             End Sub
-        Uhr.Start()
-        Schritt()
-        Warten(Function() Text IsNot Nothing, 5)
-        Uhr.Dispose()
+        Im_Dialog(Schritt, Sub(f)
+                               Text = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                               f.Close()
+                           End Sub)
         Return Text
+    End Function
+
+    ''' <summary>Ein Text aus dem Ordner Texte.</summary>
+    Function Texte(Datei As String) As String
+        Return File.ReadAllText("Texte/" & Datei & ".txt")
+    End Function
+
+    ''' <summary>Führt ein Programm aus und gibt seine Ausgabe (UTF-8) zurück.</summary>
+    Function Befehl(Datei As String, Argumente As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(Datei, Argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
+        Dim Ausgabe = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return Ausgabe.Trim()
     End Function
 End Module
 
@@ -245,12 +249,7 @@ Public Module Dialoge
                   End Function, 60)
         Assert.NotNull(Neu)
         ' Der PDF-Drucker schreibt die Datei nach und nach; fertig ist sie, wenn CUPS keinen Auftrag mehr hat.
-        Ui.Warten(Function()
-                      Dim p = Process.Start(New ProcessStartInfo("lpstat", "-o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                      Dim Auftraege = p.StandardOutput.ReadToEnd()
-                      p.WaitForExit()
-                      Return Auftraege.Trim() = ""
-                  End Function, 60)
+        Ui.Warten(Function() Ui.Befehl("lpstat", "-o") = "", 60)
         Ui.Pause(500)
         Return Neu
     End Function
