@@ -55,6 +55,7 @@ Partial Public Class Menue_PZ
     Public Sub Einstellungen()
         Anzahl_Aufgaben = 10
         Aufgabenzahl = 10 : nd_Aufgabenzahl.Value = 10
+        lb_AZahl.Text = "Aufgabenzahl: " & Anzahl_Aufgaben
         'Werte auf 10 zurücksetzen: Zins und Prozent
 
         ' Brettspiel

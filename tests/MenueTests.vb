@@ -95,6 +95,7 @@ Public Class MenueTests
                    m.bn_Abbruch_Einst.PerformClick()
                    Assert.False(m.Kopfrechnen Or m.Textaufgaben Or m.Musik Or m.Zufallswahl Or m.Brettspiel)
                    Assert.Equal(360S, m.Tage_Zinsjahr)
+                   Assert.Equal("Aufgabenzahl: 10", m.lb_AZahl.Text)
                    Assert.True(m.rb_3_Versuche.Checked And m.LernspielToolStripMenuItem1.Enabled)
                End Sub)
     End Sub
