@@ -1130,6 +1130,8 @@ Public Class Auswertung
             PD_Drucken.DocumentName = "Auswertung"
         End If
         ' Printing only goes to a printer. PD_Drucken.Print runs only when the dialog returns OK.
+        ' The preview shares PD_Drucken, so the printer's controller is set before the dialog.
+        PD_Drucken.PrintController = New System.Drawing.Printing.StandardPrintController
         PD_Dialog.AllowPrintToFile = False
         Dim Ergebnis As DialogResult
         Ergebnis = PD_Dialog.ShowDialog()
@@ -1344,6 +1346,7 @@ Public Class Auswertung
         Vorschau_Loesungen()
     End Sub
     Private Sub Vorschau()
+        PD_Drucken.PrintController = New System.Drawing.Printing.PreviewPrintController
         PD_Vorschau.ShowDialog()
     End Sub
 

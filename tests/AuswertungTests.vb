@@ -77,7 +77,10 @@ Public Class AuswertungTests
     Sub Titel_des_Arbeitsblatts_gibt_das_Drucken_frei()
         Ui.Run(Sub()
                    Dim a = Arbeitsblatt()
-                   Assert.False(a.VorschauToolStripMenuItem.Enabled Or a.DruckenToolStripMenuItem.Enabled)
+                   Assert.False(a.VorschauToolStripMenuItem.Enabled Or a.DruckenToolStripMenuItem.Enabled Or a.bn_Weiter.Enabled)
+                   Assert.Equal(ToolStripItemPlacement.Main, a.HilfeToolStripMenuItem.Placement)
+                   a.HilfeToolStripMenuItem.PerformClick()
+                   Assert.Equal("Arbeitsblatt drucken-Titel", MyProject.Forms.Lernspielhilfe.cb_Inhalt.Text)
                    a.tb_Titel_Arbeitsblatt.Text = "Klasse 7b"
                    a.bn_Titel_Arbeitsblatt.PerformClick()
                    Assert.False(a.gb_Titel_Arbeitsblatt.Visible)
@@ -101,18 +104,25 @@ Public Class AuswertungTests
                End Sub)
     End Sub
 
+    ''' <summary>Vorschau und Drucker teilen ein Dokument: erst Vorschau, dann Druck, und umgekehrt.</summary>
     <Fact>
     Sub Druck_auf_den_Drucker()
         Ui.Run(Sub()
                    Dim a = Arbeitsblatt()
                    a.tb_Titel_Arbeitsblatt.Text = "Klasse 7b"
                    a.bn_Titel_Arbeitsblatt.PerformClick()
+                   Assert.True(Vorschau_Seiten(Sub() a.VorschauToolStripMenuItem.PerformClick()) > 0)
                    Dim Aufgaben = PDF_Text(Drucken(Sub() a.DruckerToolStripMenuItem.PerformClick()))
                    Assert.Contains("Klasse 7b", Aufgaben)
                    Assert.Contains("Bearbeite bitte folgende Aufgaben:", Aufgaben)
                    Assert.Contains("Lösung: Prozentwert = ____________", Aufgaben)
                    Dim Loesungen = PDF_Text(Drucken(Sub() a.DruckerToolStripMenuItem1.PerformClick()))
                    Assert.Contains("Lösung: Prozentwert =", Loesungen)
+                   Dim Vorher = IO.Directory.GetFiles(PDF_Ordner)
+                   Assert.True(Vorschau_Seiten(Sub() a.VorschauLoesungenToolStripMenuItem.PerformClick()) > 0)
+                   Ui.Pause(3000)
+                   Assert.Equal("", Ui.Befehl("lpstat", "-o"))
+                   Assert.Equal(Vorher, IO.Directory.GetFiles(PDF_Ordner))
                End Sub)
     End Sub
 
@@ -153,6 +163,28 @@ Public Class AuswertungTests
         Ui.Warten(Function() Seiten.Count > 0, 10)
         Vorschau.Close()
     End Sub
+
+    ''' <summary>
+    ''' Öffnet die Vorschau, schließt sie, sobald sie ihre Seitenbilder hat, und gibt deren Zahl zurück.
+    ''' Andere Dialoge, etwa eine Fehlermeldung der Vorschau, schließt sie gleich mit.
+    ''' </summary>
+    Private Shared Function Vorschau_Seiten(Schritt As Action) As Integer
+        Dim Seiten As Drawing.Printing.PreviewPageInfo() = Nothing
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 For i = Application.OpenForms.Count - 1 To 0 Step -1
+                                     Dim f = Application.OpenForms(i)
+                                     If Not (f.Modal And f.Visible) Then Continue For
+                                     Dim Vorschau = TryCast(f, PrintPreviewDialog)
+                                     If Vorschau IsNot Nothing Then Seiten = Feld(Of Drawing.Printing.PreviewPageInfo())(Vorschau.PrintPreviewControl, "page_infos")
+                                     If Vorschau Is Nothing OrElse Seiten IsNot Nothing Then f.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Schritt()
+        Uhr.Dispose()
+        Return If(Seiten Is Nothing, 0, Seiten.Length)
+    End Function
 
     Private Shared Function PDF_Text(Datei As String) As String
         Return Befehl("pdftotext", "-enc UTF-8 """ & Datei & """ -")
