@@ -95,11 +95,11 @@ Public Class AuswertungTests
                    a.bn_Titel_Arbeitsblatt.PerformClick()
                    Dim Saetze As New List(Of Short)
                    AddHandler a.PD_Drucken.PrintPage, Sub(s, e) Saetze.Add(Feld(Of Short)(a, "S_Zaehler"))
-                   Assert.True(Im_Dialog(Sub() a.VorschauToolStripMenuItem.PerformClick(), Sub(f) Schliessen(f, Saetze)))
+                   Assert.True(Vorschau_Seiten(Sub() a.VorschauToolStripMenuItem.PerformClick()) > 0)
                    Assert.Equal({1S}, Saetze)
                    Assert.Contains("Bearbeite bitte folgende Aufgaben:", Feld(Of String)(a, "Ausdruck"))
                    Saetze.Clear()
-                   Assert.True(Im_Dialog(Sub() a.VorschauLoesungenToolStripMenuItem.PerformClick(), Sub(f) Schliessen(f, Saetze)))
+                   Assert.True(Vorschau_Seiten(Sub() a.VorschauLoesungenToolStripMenuItem.PerformClick()) > 0)
                    Assert.Equal({2S}, Saetze)
                End Sub)
     End Sub
@@ -156,12 +156,6 @@ Public Class AuswertungTests
                    Dim h = MyProject.Forms.Lernspielhilfe
                    Assert.Contains("Hilfe zu: Startfenster", PDF_Text(Drucken(Sub() h.bn_Drucken.PerformClick())))
                End Sub)
-    End Sub
-
-    ''' <summary>Schließt die Vorschau, sobald sie ihre Seiten gezeichnet hat.</summary>
-    Private Shared Sub Schliessen(Vorschau As Form, Seiten As List(Of Short))
-        Ui.Warten(Function() Seiten.Count > 0, 10)
-        Vorschau.Close()
     End Sub
 
     ''' <summary>
