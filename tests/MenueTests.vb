@@ -228,28 +228,28 @@ Public Class MenueTests
     ''' <summary>Startet das Programm und klickt im Menü auf "Beenden" (mit xdotool).</summary>
     <Fact>
     Sub Beenden_schliesst_das_Programm()
-        Dim Stelle As Drawing.Point
+        ' Alles auf dem Fenster-Thread: so öffnet kein anderer Test ein Hauptfenster, das xdotool treffen könnte.
         Ui.Run(Sub()
                    Dim m = Ui.Hauptfenster()
                    Dim Feld = m.BeendenToolStripMenuItem1.Bounds
                    Dim Schirm = m.MenuStrip1.PointToScreen(New Drawing.Point(Feld.X + Feld.Width \ 2, Feld.Y + Feld.Height \ 2))
-                   Stelle = New Drawing.Point(Schirm.X - m.Left, Schirm.Y - m.Top)
+                   Dim Stelle = New Drawing.Point(Schirm.X - m.Left, Schirm.Y - m.Top)
                    Ui.Neustart()
+                   Dim Vorher = Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10))
+                   Dim Programm = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """") With {.UseShellExecute = False})
+                   Try
+                       ' Klickt, bis das Programm endet: das Fenster kann beim Start noch einmal neu entstehen.
+                       Dim Uhr = Stopwatch.StartNew()
+                       Do Until Programm.WaitForExit(1500) OrElse Uhr.Elapsed.TotalSeconds > 40
+                           For Each Fenster In Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10)).Except(Vorher)
+                               Befehl("xdotool", $"windowraise {Fenster} mousemove --window {Fenster} 1 1 sleep 0.2 mousemove --window {Fenster} {Stelle.X} {Stelle.Y} sleep 0.2 click 1")
+                           Next
+                       Loop
+                       Assert.True(Programm.HasExited)
+                       Assert.Equal(0, Programm.ExitCode)
+                   Finally
+                       If Not Programm.HasExited Then Programm.Kill()
+                   End Try
                End Sub)
-        Dim Vorher = Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10))
-        Dim Programm = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe") & """") With {.UseShellExecute = False})
-        Try
-            ' Klickt, bis das Programm endet: das Fenster kann beim Start noch einmal neu entstehen.
-            Dim Uhr = Stopwatch.StartNew()
-            Do Until Programm.WaitForExit(1500) OrElse Uhr.Elapsed.TotalSeconds > 40
-                For Each Fenster In Befehl("xdotool", "search --name ""Prozent- und Zinsrechnung""").Split(ChrW(10)).Except(Vorher)
-                    Befehl("xdotool", $"windowraise {Fenster} mousemove --window {Fenster} 1 1 sleep 0.2 mousemove --window {Fenster} {Stelle.X} {Stelle.Y} sleep 0.2 click 1")
-                Next
-            Loop
-            Assert.True(Programm.HasExited)
-            Assert.Equal(0, Programm.ExitCode)
-        Finally
-            If Not Programm.HasExited Then Programm.Kill()
-        End Try
     End Sub
 End Class
