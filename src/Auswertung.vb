@@ -515,6 +515,12 @@ Public Class Auswertung
     ''' e.HasMorePages, so the routine called last decides these.
     ''' </summary>
     Private Sub PD_Drucken_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD_Drucken.PrintPage
+        ' Under Mono a printer's Graphics takes the program's 1/100 inch as points (1/72 inch) and hands the
+        ' same Graphics to every page, so the transform is reset and scaled by 72/100 on each page.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PD_Drucken.PrintController.IsPreview Then
+            e.Graphics.ResetTransform()
+            e.Graphics.ScaleTransform(0.72, 0.72)
+        End If
         Drucken_PZ(e)
         Select Case Kennung
             Case 1

@@ -172,6 +172,12 @@ Public Class Lernspielhilfe
         End If
     End Sub
     Private Sub Hilfe_drucken_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Hilfe_drucken.PrintPage
+        ' Under Mono a printer's Graphics takes the program's 1/100 inch as points (1/72 inch) and hands the
+        ' same Graphics to every page, so the transform is reset and scaled by 72/100 on each page.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not Hilfe_drucken.PrintController.IsPreview Then
+            e.Graphics.ResetTransform()
+            e.Graphics.ScaleTransform(0.72, 0.72)
+        End If
         Dim HilfeSchrift As New Font("Microsoft Sans Serif", 12)
         Dim Schriftabstand As Single = 25
         Dim Spalte, Zeile As Single

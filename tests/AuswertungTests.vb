@@ -18,13 +18,13 @@ Public Class AuswertungTests
         Return MyProject.Forms.Auswertung
     End Function
 
-    Private Shared Function Arbeitsblatt() As Auswertung
+    Private Shared Function Arbeitsblatt(Optional Aufgaben As Integer = 3) As Auswertung
         Dim m = Ui.Hauptfenster()
-        Spieler_waehlen(m, 3, m.pb_m_2)
+        Spieler_waehlen(m, Aufgaben, m.pb_m_2)
         m.AufgabenDruckenToolStripMenuItem.PerformClick()
         Prozentrechnung_starten(m)
         Dim b = MyProject.Forms.Rechenblatt_P
-        b.bn_Loesung.PerformClick() : b.bn_Loesung.PerformClick() : b.bn_Loesung.PerformClick()
+        For i = 1 To Aufgaben : b.bn_Loesung.PerformClick() : Next
         Return MyProject.Forms.Auswertung
     End Function
 
@@ -104,11 +104,14 @@ Public Class AuswertungTests
                End Sub)
     End Sub
 
-    ''' <summary>Vorschau und Drucker teilen ein Dokument: erst Vorschau, dann Druck, und umgekehrt.</summary>
+    ''' <summary>
+    ''' Vorschau und Drucker teilen ein Dokument: erst Vorschau, dann Druck, und umgekehrt.
+    ''' Gedruckt stehen alle zehn Aufgaben in ganzen Zeilen auf zwei Seiten.
+    ''' </summary>
     <Fact>
     Sub Druck_auf_den_Drucker()
         Ui.Run(Sub()
-                   Dim a = Arbeitsblatt()
+                   Dim a = Arbeitsblatt(10)
                    a.tb_Titel_Arbeitsblatt.Text = "Klasse 7b"
                    a.bn_Titel_Arbeitsblatt.PerformClick()
                    Assert.True(Vorschau_Seiten(Sub() a.VorschauToolStripMenuItem.PerformClick()) > 0)
@@ -117,6 +120,10 @@ Public Class AuswertungTests
                    Assert.Contains("Bearbeite bitte folgende Aufgaben:", Aufgaben)
                    Assert.Contains("Lösung: Prozentwert = ____________", Aufgaben)
                    Dim Loesungen = PDF_Text(Drucken(Sub() a.DruckerToolStripMenuItem1.PerformClick()))
+                   For Each Blatt In {Aufgaben, Loesungen}
+                       Assert.Equal(10, Text.RegularExpressions.Regex.Matches(Blatt, "\d+\) Grundwert: .*berechne den Prozentwert!$", Text.RegularExpressions.RegexOptions.Multiline).Count)
+                       Assert.Contains("Seite 1", Blatt) : Assert.Contains("Seite 2", Blatt)
+                   Next
                    Assert.Contains("Lösung: Prozentwert =", Loesungen)
                    Dim Vorher = IO.Directory.GetFiles(PDF_Ordner)
                    Assert.True(Vorschau_Seiten(Sub() a.VorschauLoesungenToolStripMenuItem.PerformClick()) > 0)
