@@ -595,6 +595,10 @@ Partial Public Class Spielbrett
         Anrede_festlegen(aktiver_Spieler)
         lb_Aufforderung.Text = Anweisungen_Brettspiel(3) & Anrede & Spielerliste(aktiver_Spieler, 0) & "!"
         Aufforderung_sprechen("Brettspiel_3", 3550)
+        ' The label left dark by the last event is restored, so the cycle starts with none dark.
+        For Each Schild As Label In {lb_Ereignis_1, lb_Ereignis_2, lb_Ereignis_3, lb_Ereignis_4, lb_Ereignis_5}
+            Schild.BackColor = Color.WhiteSmoke : Schild.ForeColor = Color.Black
+        Next
         Ereigniszaehler = 1
         bn_Ereignis_stopp.Select()
         Timer3.Enabled = True
@@ -668,10 +672,9 @@ Partial Public Class Spielbrett
         ' The timer stops before the labels are read, so the highlight can no longer change.
         Timer3.Enabled = False
 
-        ' The dark gray back color is the only record of the chosen event. Labels are not reset
-        ' between events, so a label darkened earlier can still be dark. When several are dark,
-        ' the highest number wins, because later checks overwrite Aufgabe. If none is dark,
-        ' Aufgabe keeps its previous value.
+        ' The dark gray back color is the only record of the chosen event. Ereignis restores all
+        ' labels before the cycle, so only the highlighted one is dark. If none is dark, Aufgabe
+        ' keeps its previous value.
         If lb_Ereignis_1.BackColor = Color.DarkGray Then
             Aufgabe = "1"
         End If

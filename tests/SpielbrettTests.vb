@@ -136,6 +136,12 @@ Public Class SpielbrettTests
                    ' Zurück: ab zwei Felder davor das nächste freie (12 -> 10).
                    Assert.Equal(10S, s.Platzzaehler(1))
                    Assert.Equal(2S, s.aktiver_Spieler)
+                   ' Das zuletzt gewählte Ereignis ist nicht mehr markiert: es gilt das neue.
+                   Feld_setzen(s, 2, 9)
+                   Wuerfeln(s, 3)
+                   Ereignis_waehlen(s, 1)
+                   Assert.Equal(2S, s.aktiver_Spieler)
+                   Assert.StartsWith(Anweisung(6), s.lb_Aufforderung.Text)
                End Sub)
     End Sub
 
