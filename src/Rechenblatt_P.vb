@@ -623,6 +623,8 @@ Public Class Rechenblatt_P
     ''' </summary>
     Sub Loesung_in_Druckvorlage(ByVal Wertung As String)
         Dim Einheit As String = ""
+        ' Druck holds tasks 1 to 100; under the time limit later tasks are not recorded.
+        If A_Zaehler > 100 Then Exit Sub
 
         If Textaufgaben Then
             Einheit = " " & lb_Benennung.Text
@@ -961,6 +963,7 @@ Public Class Rechenblatt_P
         Dim Ps_Text As String = ""
         Dim A_Text As String = ""
         Dim L_String As String = ""
+        If A_Zaehler > 100 Then Exit Sub
 
         ' Two-digit numbers get one space and one-digit numbers three, so the task texts line up.
         If A_Zaehler > 9 Then

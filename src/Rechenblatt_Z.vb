@@ -741,6 +741,8 @@ Public Class Rechenblatt_Z
     ''' </summary>
     Sub Loesung_in_Druckvorlage(ByVal lsg As Double)
         Dim Ausdruck1, Ausdruck2 As String
+        ' Druck holds tasks 1 to 100; under the time limit later tasks are not recorded.
+        If A_Zaehler > 100 Then Exit Sub
         Ausdruck1 = ""
         Ausdruck2 = ""
         Select Case RechenartTemp
@@ -1181,6 +1183,7 @@ Public Class Rechenblatt_Z
         Ausdruck2 = ""
         B = ""
         Kopf = ""
+        If A_Zaehler > 100 Then Exit Sub
 
         ' Numbers below 10 get extra spaces so the task text lines up with two-digit numbers.
         If A_Zaehler > 9 Then

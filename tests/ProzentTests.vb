@@ -163,6 +163,8 @@ Public Class ProzentTests
                    Prozent_loesen(b)
                    Dim Rest = Feld(Of Double())(b, "Zeit_pro_Spieler")
                    Assert.True(Rest(1) < 60000)
+                   ' Aufgabe 101: nur die ersten 100 Aufgaben kommen in den Druck.
+                   b.A_Zaehler = 100
                    b.bn_Naechste_A.PerformClick()
                    Prozent_loesen(b)
                    Rest(1) = 300

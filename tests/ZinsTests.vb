@@ -133,6 +133,10 @@ Public Class ZinsTests
                    Dim b = MyProject.Forms.Rechenblatt_Z
                    Assert.True(b.lb_Zeitanzeige.Visible And Not b.bn_Hilfe.Visible)
                    Zins_loesen(b)
+                   ' Aufgabe 101: nur die ersten 100 Aufgaben kommen in den Druck.
+                   b.A_Zaehler = 100
+                   b.bn_Naechste_A.PerformClick()
+                   Zins_loesen(b)
                    Feld(Of Integer())(b, "Zeit_pro_Spieler")(1) = 200
                    b.bn_Naechste_A.PerformClick()
                    b.bn_Naechster_Spieler.PerformClick()
