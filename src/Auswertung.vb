@@ -206,7 +206,7 @@ Public Class Auswertung
             ' Dateiname becomes the suggested name in Datei_speichern, made of player name, day,
             ' month and time.
             Dateiname = Spielerliste(S_Zaehler, 0) & ", " & Datum_Uhrzeit
-            Uebungsart = " " & Uebungsart
+            Uebungsart = " " & Uebungsart.TrimStart()
             Satz_1 = Anrede & Spielerliste(S_Zaehler, 0) & "," & vbCr
             Dim Saetze_2_3 As String
             Saetze_2_3 = "im Bereich" & Uebungsart & ", hast du "
@@ -1202,8 +1202,8 @@ Public Class Auswertung
         If Musik Then
             My.Computer.Audio.Play(Pfad & Pfadname, _
                           AudioPlayMode.Background)
-            ' The stopwatch is reset only in Timer1_Tick, after Soundzeit has passed.
-            StopUhr.Start()
+            ' Restart times each clip from its own start, also when the previous one still runs.
+            StopUhr.Restart()
             Timer1.Enabled = True
         End If
     End Sub

@@ -222,9 +222,8 @@ Partial Public Class Spielbrett
     Public Sub Sprechen()
         ' With Musik False nothing plays and no animation starts.
         If Musik = True Then
-            ' Start does not zero the watch; only Reset in the tick or in Sprechen_abbrechen does.
-            ' A new prompt during a running one therefore keeps counting from the earlier start.
-            StopUhr.Start()                                                                     ' Messung starten
+            ' Restart zeroes the watch, so a new prompt during a running one is timed from its own start.
+            StopUhr.Restart()                                                                   ' Messung starten
             ' Playing a file through My.Computer.Audio replaces any sound it is already playing.
             My.Computer.Audio.Play(Pfad & Pfadname, AudioPlayMode.Background)                   ' Soundmeldung im Hintergund abspielen
             Timer_sprechen.Enabled = True                                                       ' Bild Timer freigeben (startet die Animation, wenn die Zeit abgelaufen ist)
