@@ -9,6 +9,8 @@ Partial Class Hilfe_PZ
             components.Dispose()
         End If
         MyBase.Dispose(disposing)
+        ' The help picture is loaded from file on each load and released with the form.
+        If disposing AndAlso Bild IsNot Nothing Then Bild.Dispose()
     End Sub
 
     'Wird vom Windows Form-Designer benötigt.

@@ -112,7 +112,9 @@ Public Class Lernspielhilfe
 
         cb_Inhalt.Text = Inhalt(Hilfenummer)
         cb_Inhalt.SelectAll()
+        Dim altes_Bild As Image = pb_Hilfe.Image
         pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/" & Inhalt(Hilfenummer) & ".jpg")
+        If altes_Bild IsNot Nothing Then altes_Bild.Dispose()
     End Sub
     ''' <summary>
     ''' Returns 0 when no entry matches, the same as for the first topic.
@@ -187,6 +189,7 @@ Public Class Lernspielhilfe
         ' Writes the topic title at the top margin and puts the help image 50 units below it.
         e.Graphics.DrawString("Hilfe zu: " & Inhalt(Hilfenummer), HilfeSchrift, Brushes.Black, Spalte, Zeile)
         e.Graphics.DrawImage(pb_Hilfe.Image, Spalte, Zeile + 50)
+        HilfeSchrift.Dispose()
     End Sub
 
     Private Sub bn_Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Drucken.Click
