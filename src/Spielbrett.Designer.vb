@@ -1,4 +1,4 @@
-Partial Public Class Spielbrett
+Partial Class Spielbrett
     Inherits System.Windows.Forms.Form
 
     Private components As System.ComponentModel.IContainer

@@ -1,4 +1,0 @@
-Partial Public Class Menue_PZ
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class Spielbrett
-    Inherits System.Windows.Forms.Form
-
-End Class
