@@ -1193,7 +1193,7 @@ Public Class Auswertung
         Monatsnamen(11) = "Nov"
         Monatsnamen(12) = "Dez"
     End Sub
-    Private Sub tbKeyEvents_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles bn_Neues_Spiel.KeyPress
+    Private Sub bn_Neues_Spiel_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles bn_Neues_Spiel.KeyPress
         If e.KeyChar = ChrW(Keys.Enter) Then
         End If
     End Sub
@@ -1280,7 +1280,7 @@ Public Class Auswertung
         End If
     End Sub
 
-    Private Sub bn_fertig_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_fertig.Click
+    Private Sub bn_fertig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_fertig.Click
         gb_fertig.Visible = False
         ' All 20 lines are cleared, so the next print or save does not reuse text from this one.
         For i = 1 To 20
@@ -1360,12 +1360,12 @@ Public Class Auswertung
     ''' Keeps the two layout options mutually exclusive. Drucken_Bruch_2 reads
     ''' AufgabenProZeile_1_ToolStripMenuItem1.Checked.
     ''' </summary>
-    Private Sub AufgabenProZeile_1_ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufgabenProZeile_1_ToolStripMenuItem1.Click
+    Private Sub AufgabenProZeile_1_ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufgabenProZeile_1_ToolStripMenuItem1.Click
         AufgabenProZeile_1_ToolStripMenuItem1.Checked = True
         AufgabenProZeile_2_ToolStripMenuItem1.Checked = False
     End Sub
 
-    Private Sub AufgabenProZeile_2_ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufgabenProZeile_2_ToolStripMenuItem1.Click
+    Private Sub AufgabenProZeile_2_ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AufgabenProZeile_2_ToolStripMenuItem1.Click
         AufgabenProZeile_1_ToolStripMenuItem1.Checked = False
         AufgabenProZeile_2_ToolStripMenuItem1.Checked = True
     End Sub

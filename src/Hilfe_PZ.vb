@@ -14,7 +14,7 @@ Public Class Hilfe_PZ
     ''' window is open are not seen. Close disposes a form shown with Show, so the next use of the
     ''' default instance loads again with the current Kennzahl.
     ''' </summary>
-    Private Sub Hilfe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Hilfe_PZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Pfad = Menue_PZ.Pfad                                        ' Den aktuellen Pfad laden um die Po ststellung/Animationsfigur darzustellen
         Kennzahl = Menue_PZ.Kennzahl                                ' Die Kennzahl  des Rechenfensters ermitteln
         Musik = Menue_PZ.Musik

@@ -9,7 +9,7 @@ Public Class Lernspielhilfe
     Private Max_Hilfenummer As Short
     Friend Hilfekennung As Short
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Lernspielhilfe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Item_Hilfe As Object
         Dim Einzelhilfe As String
         Dim Hilfefenster As Short
@@ -99,7 +99,7 @@ Public Class Lernspielhilfe
         ' An unmatched text yields 0.
         Hilfenummer = CShort(Nummer_feststellen(cb_Inhalt.Text))
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Inhalt.SelectedIndexChanged
+    Private Sub cb_Inhalt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cb_Inhalt.SelectedIndexChanged
         Hilfenummer = cb_Inhalt.SelectedIndex
         Hilfe_aufrufen()
     End Sub

@@ -230,7 +230,7 @@ Partial Public Class Menue_PZ
 
     End Sub
 
-    Private Sub AufgabenDruckenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub AufgabenDruckenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles AufgabenDruckenToolStripMenuItem.Click
         ' Worksheet printing requires a single player.
         If AZ_Spieler > 1 Then
@@ -692,7 +692,7 @@ Partial Public Class Menue_PZ
     End Sub
 
 
-    Private Sub Direkt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_direkt.Click
+    Private Sub pb_direkt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_direkt.Click
         ' Eigene_Wahl makes Spielfiguren_laden use the generic m_n and w_n figures. The list is
         ' cleared, and gewaehlt restarts at slot 1.
         Eigene_Wahl = True

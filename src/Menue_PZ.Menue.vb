@@ -390,7 +390,7 @@ Partial Public Class Menue_PZ
         End If
     End Sub
 
-    Private Sub Timer_Startbild_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Startbild.Tick
+    Private Sub Timer_Startbild_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Startbild.Tick
         ' The first tick still uses the interval set at design time; every later title frame
         ' follows 20 ms apart.
         Timer_Startbild.Interval = 20

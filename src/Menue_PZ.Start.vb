@@ -2,7 +2,7 @@ Imports System.IO.StreamReader
 Partial Public Class Menue_PZ
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Menue_PZ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' All file paths below are built from the process working directory. Image.FromFile throws
         ' if a picture is missing there, which aborts the load.
         Pfad = CurDir()

@@ -73,7 +73,7 @@ Public Class Rechenblatt_P
     ''' </summary>
     Dim StopUhr As New Stopwatch
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Rechenblatt_P_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Zaehler, Z1, Z21, Z2, Z3, Z4, Z5, Z6, Z7, Z8, Zeit_bis As Short
 
         Pfad = Menue_PZ.Pfad
@@ -1382,7 +1382,7 @@ Public Class Rechenblatt_P
         bn_Schluss.Select()
     End Sub
 
-    Private Sub bn_Schluss_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Schluss.Click
+    Private Sub bn_Schluss_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Schluss.Click
         gb_Ende.Visible = False
         If Not rb_ja.Checked Then
             bn_Loesung.Enabled = True

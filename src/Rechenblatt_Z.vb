@@ -73,7 +73,7 @@ Public Class Rechenblatt_Z
     Private Aufforderungen(10) As String
     Private StopUhr As New Stopwatch
 
-    Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Rechenblatt_Z_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Pfad = Menue_PZ.Pfad
         pb_Aufgabe.BackgroundImage = Image.FromFile(Pfad & "/Bilder/Zinsrahmen.jpg")
         Kommentare_laden()
@@ -212,7 +212,7 @@ Public Class Rechenblatt_Z
         'Teilzaehler = Arrayspeicherplatz aus LevelSpeicher
         '                    von 1 bis Ende, bedingt durch Abfrage,
         'd.h. von 0 bis 9
-        'Teilzaehler ist in Form2 definiert:
+        'Teilzaehler ist in Rechenblatt_Z definiert:
         Teilzaehler = RND.Next(0, Ende)
         If Textaufgaben Then
             lb_Aufgabe.Visible = True
@@ -1480,12 +1480,12 @@ Public Class Rechenblatt_Z
         lb_Prozentwert.Visible = False
         pb_Aufgabe.Visible = False
     End Sub
-    Private Sub tbKeyEvents_KeyPress(sender As Object, e As KeyPressEventArgs) Handles bn_Naechste_A.KeyPress
+    Private Sub bn_Naechste_A_KeyPress(sender As Object, e As KeyPressEventArgs) Handles bn_Naechste_A.KeyPress
         'Enter - Taste
         If e.KeyChar = ChrW(CInt(Windows.Forms.Keys.Return)) Then
         End If
     End Sub 'Enter - Taste 
-    Private Sub tbKeyEvents_KeyPress2(sender As Object, e As KeyPressEventArgs) Handles bn_Naechster_Spieler.KeyPress
+    Private Sub bn_Naechster_Spieler_KeyPress(sender As Object, e As KeyPressEventArgs) Handles bn_Naechster_Spieler.KeyPress
         'Enter - Taste
         If e.KeyChar = ChrW(CInt(Windows.Forms.Keys.Return)) Then
         End If
@@ -1703,7 +1703,7 @@ Public Class Rechenblatt_Z
         gb_Ende.Visible = True
         bn_Schluss.Select()
     End Sub
-    Private Sub bn_Schluss_Click_1(sender As Object, e As EventArgs) Handles bn_Schluss.Click
+    Private Sub bn_Schluss_Click(sender As Object, e As EventArgs) Handles bn_Schluss.Click
         gb_Ende.Visible = False
         If Not rb_ja.Checked Then
             bn_Loesung.Enabled = True

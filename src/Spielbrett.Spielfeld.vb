@@ -325,7 +325,7 @@ Partial Public Class Spielbrett
     End Sub
 #End Region
 
-    Private Sub bn_Zurueck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Spiel_beenden.Click
+    Private Sub bn_Spiel_beenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Spiel_beenden.Click
 
         Me.Close()
         ' Only Kennung 6 closes the help and the worksheet chosen by Rechenart, then reopens the
@@ -415,7 +415,7 @@ Partial Public Class Spielbrett
         Anf_Wuerfel_1Y = 520
         Anf_Wuerfel_2X = 560
         Anf_Wuerfel_2Y = 520
-        ' Stays disabled until vor_oder_zurueck or bn_Zurueck_Click enables it again, so a roll
+        ' Stays disabled until vor_oder_zurueck or bn_Spiel_beenden_Click enables it again, so a roll
         ' cannot start during a turn.
         bn_Wuerfel.Enabled = False
         ' Random.Next excludes its upper bound, so Bildzaehler is 1 to 8 and Augenzahl is 1 to 6.
