@@ -461,8 +461,8 @@ Public Class Auswertung
     End Sub
 
     Function Text_in_Druckvorlage(ByVal TA As String, ByVal Laenge As Int16) As String
-        Dim Ausdruck1, Ausdruck_Ges As String
-        Dim Anz_S, Teiler, Teiler_S As Int16
+        Dim Ausdruck_Ges As String
+        Dim Teiler, Teiler_S As Int16
         Dim Areihung(4) As String
         Ausdruck_Ges = ""
         Teiler_S = 1
@@ -548,7 +548,6 @@ Public Class Auswertung
 
     Sub Drucken_AddSub(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim Aufgab_a, Aufgabenzahl As Int16
-        Dim ZeilenHöhenWert As Single
         ' Lege die gewünschte Größe fest
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
@@ -558,7 +557,6 @@ Public Class Auswertung
         Dim MeinFont As New Font("Courier New", 12)
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         y = e.MarginBounds.Top
         Rand_unten = e.MarginBounds.Bottom
@@ -566,7 +564,6 @@ Public Class Auswertung
         ' number of tasks.
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
         x = Rand_links
-        aktuelle_Zeile = y
         ' The title and the Ausdruck header are drawn only on the first page. Later pages start
         ' directly at the top margin with the next task.
         If Seitenzahl = 1 Then
@@ -600,8 +597,7 @@ Public Class Auswertung
             ' Three tasks per row, 230 apart. Druckzeile advances by 3, so one pass draws tasks n,
             ' n+1 and n+2.
             Do
-                ZeilenHöhenWert = ZeilenHöhe
-                Aufgab_a = Math.Round(ZeilenHöhenWert)
+                Aufgab_a = Math.Round(ZeilenHöhe)
                 e.Graphics.DrawString(Druck(S_Zaehler, Druckzeile, 1), MeinFont, Brushes.Black, Rand_links, y)
                 Rand_links = Rand_links + 230
                 e.Graphics.DrawString(Druck(S_Zaehler, Druckzeile + 1, 1), MeinFont, Brushes.Black, Rand_links, y)
@@ -630,7 +626,6 @@ Public Class Auswertung
 
     Sub Drucken_AddSub_schriftlich(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim Aufgabenzahl As Int16
-        Dim ZeilenHöhenWert As Single
         ' Lege die gewünschte Größe fest
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
@@ -642,13 +637,11 @@ Public Class Auswertung
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim ZeilenHöhe_1 As Single = MeinText.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         y = e.MarginBounds.Top
         Rand_unten = e.MarginBounds.Bottom
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
         x = Rand_links
-        aktuelle_Zeile = y
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
                 e.Graphics.DrawString(Drucktitel, MeinFont, Brushes.Black, Rand_links, y)
@@ -665,7 +658,7 @@ Public Class Auswertung
         End If
         ' Every task takes Anzahl_Dez + 3 text rows. Aufgab_a estimates the height of the next
         ' block, so a block that would cross the bottom margin goes to the next page.
-        Dim Aufgab_a, Aufgab_b As Int16
+        Dim Aufgab_a As Int16
         Do
             If Arbeitsblatt_drucken Then
                 Aufgab_a = Math.Round((Anzahl_Dez + 2) * ZeilenHöhe_1)
@@ -725,7 +718,6 @@ Public Class Auswertung
     Sub Drucken_1x1(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
 
         Dim Aufgabenzahl, Aufgab_a As Int16
-        Dim ZeilenHöhenWert As Single
         ' Lege die gewünschte Größe fest
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
@@ -735,7 +727,6 @@ Public Class Auswertung
         Dim MeinFont As New Font("Courier New", 12)
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
 
         Rand_links = e.MarginBounds.Left - 40
         y = e.MarginBounds.Top
@@ -743,7 +734,6 @@ Public Class Auswertung
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
 
         x = Rand_links
-        aktuelle_Zeile = y
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
                 e.Graphics.DrawString(Drucktitel, MeinFont, Brushes.Black, Rand_links, y)
@@ -772,8 +762,7 @@ Public Class Auswertung
             Loop While y + 35 * Anz_Zeilen <= e.MarginBounds.Bottom And Druckzeile <= Aufgabenzahl
         Else
             Do
-                ZeilenHöhenWert = ZeilenHöhe
-                Aufgab_a = Math.Round(ZeilenHöhenWert)
+                Aufgab_a = Math.Round(ZeilenHöhe)
                 e.Graphics.DrawString(Druck(S_Zaehler, Druckzeile, 1), MeinFont, Brushes.Black, Rand_links, y)
                 Rand_links = Rand_links + 235
                 e.Graphics.DrawString(Druck(S_Zaehler, Druckzeile + 1, 1), MeinFont, Brushes.Black, Rand_links, y)
@@ -800,7 +789,7 @@ Public Class Auswertung
     End Sub
 
     Sub Drucken_Bruch_1(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim Aufgabenzahl, Aufgab_a As Int16
+        Dim Aufgabenzahl As Int16
         ' Lege die gewünschte Größe fest
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
@@ -812,14 +801,12 @@ Public Class Auswertung
 
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         y = e.MarginBounds.Top
         Rand_unten = e.MarginBounds.Bottom
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
 
         x = Rand_links
-        aktuelle_Zeile = y
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
                 e.Graphics.DrawString(Drucktitel, MeinFont1, Brushes.Black, Rand_links, y)
@@ -886,14 +873,12 @@ Public Class Auswertung
         Dim MeinFont As New Font("Courier New", 12)
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         Rand_unten = e.MarginBounds.Bottom
         y = e.MarginBounds.Top
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
 
         x = Rand_links
-        aktuelle_Zeile = y
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
                 e.Graphics.DrawString(Drucktitel, MeinFont, Brushes.Black, Rand_links, y)
@@ -963,14 +948,12 @@ Public Class Auswertung
         Dim MeinFont As New Font("Arial", 12)
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         y = e.MarginBounds.Top
         Rand_unten = e.MarginBounds.Bottom
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
 
         x = Rand_links
-        aktuelle_Zeile = y
         ' The title is drawn in Courier New and the remaining text in Arial.
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
@@ -1016,7 +999,6 @@ Public Class Auswertung
 
     Sub Drucken_QuGl(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
         Dim Aufgabenzahl As Int16
-        Dim ZeilenHöhenWert As Single
         ' Lege die gewünschte Größe fest
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
@@ -1026,7 +1008,6 @@ Public Class Auswertung
         Dim MeinFont As New Font("Arial", 12)
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         ' This layout starts 20 above the top margin.
         y = e.MarginBounds.Top - 20
@@ -1034,7 +1015,6 @@ Public Class Auswertung
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
 
         x = Rand_links
-        aktuelle_Zeile = y
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
                 MeinFont = New Font("Courier New", 12)
@@ -1075,7 +1055,7 @@ Public Class Auswertung
     End Sub
 
     Sub Drucken_L_Bruch(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim Aufgabenzahl, Aufgab_a As Int16
+        Dim Aufgabenzahl As Int16
         ' Lege die gewünschte Größe fest
         PD_Vorschau.Width = 600
         PD_Vorschau.Height = 800
@@ -1085,14 +1065,12 @@ Public Class Auswertung
         Dim MeinFont As New Font("Courier New", 12)
         Dim ZeilenHöhe As Single = MeinFont.GetHeight(e.Graphics)
         Dim Rand_links, Rand_unten, y, x As Single
-        Dim aktuelle_Zeile As Int16
         Rand_links = e.MarginBounds.Left - 40
         Rand_unten = e.MarginBounds.Bottom
         y = e.MarginBounds.Top
         If Zeitgrenze Then Aufgabenzahl = bearbeitet(S_Zaehler) Else Aufgabenzahl = Anzahl_Aufgaben
 
         x = Rand_links
-        aktuelle_Zeile = y
         If Seitenzahl = 1 Then
             If Arbeitsblatt_drucken Then
                 e.Graphics.DrawString(Drucktitel, MeinFont, Brushes.Black, Rand_links, y)
@@ -1139,9 +1117,7 @@ Public Class Auswertung
         ' The preview shares PD_Drucken, so the printer's controller is set before the dialog.
         PD_Drucken.PrintController = New System.Drawing.Printing.StandardPrintController
         PD_Dialog.AllowPrintToFile = False
-        Dim Ergebnis As DialogResult
-        Ergebnis = PD_Dialog.ShowDialog()
-        If Ergebnis = Windows.Forms.DialogResult.OK Then
+        If PD_Dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             PD_Drucken.Print()
         End If
     End Sub

@@ -11,8 +11,6 @@ Public Class Lernspielhilfe
 
     Private Sub Lernspielhilfe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Item_Hilfe As Object
-        Dim Einzelhilfe As String
-        Dim Hilfefenster As Short
 
         Pfad = Menue_PZ.Pfad 'Übergabe des Pfadwertes
 
@@ -21,19 +19,16 @@ Public Class Lernspielhilfe
         ' entries give 29.
         Max_Hilfenummer = 0
         For Each Item_Hilfe In cb_Inhalt.Items 'Alle Einträge der Combobox mit Hilfen durchlaufen
-            Einzelhilfe = Item_Hilfe
             Inhalt(Max_Hilfenummer) = cb_Inhalt.Items(Max_Hilfenummer) 'Hilfeliste erstellen
             Max_Hilfenummer = Max_Hilfenummer + 1
         Next
         Max_Hilfenummer = Max_Hilfenummer - 1
 
         'Hier kann die Kennung für die erste Hilfeanzeige als Parameter übergeben werden
-        Hilfefenster = Hilfekennung
-
         ' The caller sets Hilfekennung before the form loads. Each code picks a topic whose image
         ' name matches its list entry. An unknown code leaves the box text and the picture
         ' unchanged.
-        Select Case Hilfefenster
+        Select Case Hilfekennung
             Case 1 'Startfenster'
                 cb_Inhalt.Text = "Startfenster"
                 pb_Hilfe.Image = Image.FromFile(Pfad & "/Hilfe/Startfenster.jpg")
@@ -164,12 +159,9 @@ Public Class Lernspielhilfe
     End Sub
 
     Sub Datei_drucken()
-        Dim Druck As DialogResult
-
         PD_Dialog.AllowPrintToFile = False
-        Druck = PD_Dialog.ShowDialog
         ' Prints only when the user confirms the dialog. Cancel prints nothing.
-        If Druck = DialogResult.OK Then
+        If PD_Dialog.ShowDialog = DialogResult.OK Then
             Hilfe_drucken.Print()
         End If
     End Sub

@@ -24,11 +24,9 @@ Partial Public Class Menue_PZ
     ''' at the shared counter Zaehler, which is not reset here.
     ''' </summary>
     Sub Einstellungen_Prozent()
-        Dim einzeland As Boolean
-        einzeland = CheckBox1.Checked = False And CheckBox2.Checked = False And
-            CheckBox3.Checked = False
         ' With no box checked, CheckBox1 is forced on, so the list never ends up empty.
-        If einzeland = True Then
+        If CheckBox1.Checked = False And CheckBox2.Checked = False And
+            CheckBox3.Checked = False Then
             CheckBox1.Checked = True
         End If
         If CheckBox1.Checked = True Then
@@ -55,10 +53,8 @@ Partial Public Class Menue_PZ
     ''' "23". Zaehler again continues from its value on entry.
     ''' </summary>
     Sub Einstellungen_Zins()
-        Dim einzeland As Boolean
-        einzeland = CheckBox1.Checked = False And CheckBox2.Checked = False And
-            CheckBox3.Checked = False And CheckBox4.Checked = False
-        If einzeland = True Then
+        If CheckBox1.Checked = False And CheckBox2.Checked = False And
+            CheckBox3.Checked = False And CheckBox4.Checked = False Then
             CheckBox1.Checked = True
         End If
         If CheckBox1.Checked = True Then
@@ -86,11 +82,9 @@ Partial Public Class Menue_PZ
     ''' Zaehler.
     ''' </summary>
     Sub Einstellungen_Zeit()
-        Dim einzeland As Boolean
         Dim nr As Short
         nr = 1
-        einzeland = CheckBox5.Checked = False And CheckBox6.Checked = False
-        If einzeland = True Then
+        If CheckBox5.Checked = False And CheckBox6.Checked = False Then
             CheckBox5.Checked = True
         End If
         If CheckBox5.Checked = True Then
@@ -511,7 +505,6 @@ Partial Public Class Menue_PZ
     '===============================================
 
     Private Sub pb_m_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_1.Click
-        Dim sgewaelt As String = ""
         ' gewaehlt = 4 means three players are already chosen, so further clicks are ignored. The
         ' picture is disabled after a pick, so each figure can belong to only one player.
         If gewaehlt = 4 Then 'Abbrechen
@@ -529,7 +522,6 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub pb_m_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_2.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_m_2.BorderStyle = BorderStyle.Fixed3D
@@ -542,7 +534,6 @@ Partial Public Class Menue_PZ
         End If
     End Sub
     Private Sub pb_m_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_3.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_m_3.BorderStyle = BorderStyle.Fixed3D
@@ -556,7 +547,6 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub pb_m_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_4.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_m_4.BorderStyle = BorderStyle.Fixed3D
@@ -571,7 +561,6 @@ Partial Public Class Menue_PZ
 
 
     Private Sub pb_m_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_5.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_m_5.BorderStyle = BorderStyle.Fixed3D
@@ -585,7 +574,6 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub pb_m_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_m_6.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_m_6.BorderStyle = BorderStyle.Fixed3D
@@ -600,7 +588,6 @@ Partial Public Class Menue_PZ
 
 
     Private Sub pb_w_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_1.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_w_1.BorderStyle = BorderStyle.Fixed3D
@@ -614,7 +601,6 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub pb_w_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_2.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_w_2.BorderStyle = BorderStyle.Fixed3D
@@ -628,7 +614,6 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub pb_w_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_3.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_w_3.BorderStyle = BorderStyle.Fixed3D
@@ -643,7 +628,6 @@ Partial Public Class Menue_PZ
 
 
     Private Sub pb_w_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_4.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_w_4.BorderStyle = BorderStyle.Fixed3D
@@ -658,7 +642,6 @@ Partial Public Class Menue_PZ
 
 
     Private Sub pb_w_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_5.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_w_5.BorderStyle = BorderStyle.Fixed3D
@@ -673,7 +656,6 @@ Partial Public Class Menue_PZ
 
 
     Private Sub pb_w_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pb_w_6.Click
-        Dim sgewaelt As String = ""
         If gewaehlt = 4 Then 'Abbrechen
         Else
             pb_w_6.BorderStyle = BorderStyle.Fixed3D

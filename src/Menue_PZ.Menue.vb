@@ -409,13 +409,9 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim bild As Image
-
         ' The frame number goes into the file name, e.g. Bildzaehler 3 loads
         ' "GALMEZO_Titel_Prozent_3.jpg". Frames 1 to 5 are shown, then the intro ends.
-        bild = Image.FromFile(Pfad & "/Bilder/GALMEZO_Titel_Prozent_" & Bildzaehler & ".jpg")
-
-        pb_Prozent.Image = bild
+        pb_Prozent.Image = Image.FromFile(Pfad & "/Bilder/GALMEZO_Titel_Prozent_" & Bildzaehler & ".jpg")
 
         Bildzaehler = Bildzaehler + 1
         If Bildzaehler > 5 Then

@@ -191,10 +191,9 @@ Partial Public Class Menue_PZ
         If tb_SNamen.Text = "" Then
             tb_SNamen.Select()
         Else
-            Dim Name As String = Anfangsbuchstabe_gross(tb_SNamen.Text)
             ' Column 0 holds the name and column 1 the gender. The gender is filled in by the m
             ' and w picture clicks that become visible next.
-            Spielerliste(S_Zaehler, 0) = Name
+            Spielerliste(S_Zaehler, 0) = Anfangsbuchstabe_gross(tb_SNamen.Text)
             bn_Spieler_ein.Enabled = False : tb_SNamen.Enabled = False
             mw_sichtbar()
         End If

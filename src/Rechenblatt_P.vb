@@ -74,7 +74,7 @@ Public Class Rechenblatt_P
     Dim StopUhr As New Stopwatch
 
     Private Sub Rechenblatt_P_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Zaehler, Z1, Z21, Z2, Z3, Z4, Z5, Z6, Z7, Z8, Zeit_bis As Short
+        Dim Zaehler, Z1, Z2, Z3, Z4, Z5, Z6, Z7 As Short
 
         Pfad = Menue_PZ.Pfad
         Kopfrechnen = Menue_PZ.Kopfrechnen
@@ -224,9 +224,6 @@ Public Class Rechenblatt_P
         Return (endeda)
     End Function
     Sub Aufgaben_Stellen()
-        Dim InBearbeitung As Short
-        Dim ubrig As String()
-
         If Textaufgaben Then
             tb_Antwort.Text = ""
         Else
@@ -261,9 +258,7 @@ Public Class Rechenblatt_P
                         If Spieler(S_Zaehler) = 0 Then
                             S_Zaehler = S_Zaehler + 1
                             If S_Zaehler > AZ_Spieler Then
-                                Dim endeda As Boolean = False
-                                endeda = Spielende_feststellen()
-                                If endeda Then
+                                If Spielende_feststellen() Then
                                     Spiel_vorbei()
                                     Exit Sub
                                 End If
@@ -377,11 +372,8 @@ Public Class Rechenblatt_P
     End Sub
 
     Private Sub bn_Loesung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Loesung.Click
-        Dim fertig As Boolean = False
-        Dim Nr_Durchlauf As Short
         Dim Zahl As Double
         Dim Eingabe As String = ""
-        Dim ubrig As String()
 
         Sprechen_abbrechen()
         ' Worksheet mode: OK puts the current task on the sheet. geloest counts the chosen tasks,
@@ -582,7 +574,6 @@ Public Class Rechenblatt_P
         End If
     End Sub
     Sub Ergebnis_anzeigen()
-        Dim Loesung_Zahl As Double
         If Brettspiel Then
             bn_Naechste_A.Text = "Würfelspiel"
             lb_Eingabe.Text = "Bitte auf 'Würfelspiel' klicken"
@@ -709,9 +700,8 @@ Public Class Rechenblatt_P
     ''' Example: Grundwert 20 and Prozentzahl 30 give P_Aufgabe 150.
     ''' </summary>
     Sub Aufgabenstellung()
-        Dim RechenartTemp2, Temp, P_Aufgabe, Prozentzahl, Grundwert As Double
-        Dim a, Zahl, b, Zeichen, pos, Merk, Zaehler, Zaehler1 As Integer
-        Dim P_Antwort, P_L, G_L, Ps_L As String
+        Dim Temp, P_Aufgabe, Prozentzahl, Grundwert As Double
+        Dim P_L, G_L, Ps_L As String
         Dim Einheitenzahl, Art_der_Aufgabe, BZ As Short
 
         If Textaufgaben Then
@@ -894,14 +884,13 @@ Public Class Rechenblatt_P
     ''' </summary>
     Function Kommastellen(ByVal Loesungszahl As Double)
         Dim L_String As String
-        Dim L_Laenge, L_Komma, Zeichen As Short
+        Dim L_Laenge As Short
         Dim Komma_da As Integer
         Dim Ergebnis As String = ""
 
         If Not Kopfrechnen Then
             L_String = CType(Loesungszahl, String)
             L_Laenge = CType(Len(L_String), Short)
-            L_Komma = CShort(L_String.IndexOf(","))
             If Len(L_String) > 2 Then
                 Komma_da = L_String.IndexOf(",")
                 If Komma_da = -1 Then
@@ -954,13 +943,7 @@ Public Class Rechenblatt_P
     End Function
 
     Sub Werte_in_die_Druckvorlage()
-        Dim Zusammenstellung_Aufgabe As String
-        Dim Zusammenstellung_Loesung As String
         Dim A_Anzahl As String = ""
-        Dim A_Nr As String
-        Dim P_Text As String = ""
-        Dim G_Text As String = ""
-        Dim Ps_Text As String = ""
         Dim A_Text As String = ""
         Dim L_String As String = ""
         If A_Zaehler > 100 Then Exit Sub
@@ -1011,7 +994,7 @@ Public Class Rechenblatt_P
     End Sub
 
     Sub Spiel_vorbei()
-        Dim Z1, aufgeloest As Short
+        Dim Z1 As Short
         If Zeitgrenze Then
             ' Under Zeitgrenze the task count becomes the number of rounds reached. It is capped
             ' at 99 so that the copy up to Anzahl_Aufgaben + 1 stays within Druck's upper bound of

@@ -122,10 +122,8 @@ Public Class Rechenblatt_Z
         Next
 
         'Anzahl der Tage im Zinsjahr anzeigen:
-        Dim Tage As Short
-        Tage = Tage_Zinsjahr
         ' Any other value keeps the designer text of the label.
-        Select Case Tage
+        Select Case Tage_Zinsjahr
             Case "360"
                 lb_Zeitangabe.Text = "Zinsjahr: 360 Tage"
             Case "365"
@@ -257,7 +255,6 @@ Public Class Rechenblatt_Z
     ''' </summary>
     Sub Aufgaben_Stellen()
         'Weiter auswerten:
-        Dim fertig As Boolean
         If Textaufgaben Then
             tb_Antwort.Text = ""
         Else
@@ -291,9 +288,7 @@ Public Class Rechenblatt_Z
                             S_Zaehler = S_Zaehler + 1
                             If S_Zaehler > AZ_Spieler Then
                                 'alle Spieler durch -> neue Runde
-                                fertig = False
-                                fertig = Spielende_feststellen()
-                                If fertig Then
+                                If Spielende_feststellen() Then
                                     Spiel_vorbei()
                                     Exit Sub
                                 Else
@@ -1076,13 +1071,12 @@ Public Class Rechenblatt_Z
     ''' </summary>
     Function Kommastellen(ByVal Loesungszahl As Double)
         Dim art As String = ""
-        Dim Laenge, Pos_Komma As Short 'Pos_Komma: Position des Kommas
+        Dim Laenge As Short
         Dim L As Integer
         Dim Wert_s As String
         If Not Kopfrechnen Then
             Wert_s = CStr(Loesungszahl)
             Laenge = CShort(Len(Wert_s)) 'Laenge der Zahl
-            Pos_Komma = CShort(Wert_s.IndexOf(","))
             If Len(Wert_s) > 2 Then 'erst dann Zulässigkeit der Kommastellen abprüfen.
                 L = Wert_s.IndexOf(",")
                 If L = -1 Then 'kein Komma!
@@ -1386,7 +1380,7 @@ Public Class Rechenblatt_Z
     Function Text_in_Druckvorlage(ByVal TA As String, ByVal Laenge As Short) As String 'Anzahl Zeichen je Zeile
         Dim Aufgabe As String = ""
         Dim TAV(20) As String 'Maximalwert der Anzahl der Zeilen
-        Dim Pos, I, J As Short
+        Dim Pos, I As Short
         Dim H As Short
 
         Pos = 1 '1. Element im Array

@@ -10,8 +10,6 @@ Partial Public Class Spielbrett
     Sub Anfangswerte()
         Dim SpalteAz As Short
         Dim Platz As Short
-        Dim ux, uy As Short
-        Dim Position As Point
         ' Randomize reseeds the Rnd function with a value drawn from RND.
         Randomize(RND.Next(1, 100))
         Pfad = Menue_PZ.Pfad

@@ -230,8 +230,7 @@ Partial Public Class Spielbrett
     End Function
 
     Private Sub bn_Loch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Loch.Click
-        Dim x As Short = 0
-        x = Convert.ToInt16(nd_Loch.Value)
+        Dim x As Short = Convert.ToInt16(nd_Loch.Value)
         ' An unusable target keeps gb_Loch open and asks again. Nothing on the board changes.
         If Platznummern(x, 3) = "besetzt" Or Platznummern(x, 0) = "s" Or Platznummern(x, 0) = "e" Then
             Anrede_festlegen(aktiver_Spieler)
@@ -255,7 +254,6 @@ Partial Public Class Spielbrett
         'zur Frage(aktueller Spieler)                    
         'Angaben über die Logik nach richtiger Beantwortung der Frage(ist die Frage aus der Grube, ist die Frage gefroren)
         'Angabe über Logik nach Nicht-richtiger Beantwortung der Frage
-        Dim lb_Anw As System.Windows.Forms.Label
         If Aufgabe_richtig Then
             'nach richtiger Beantwortung
             If rausgeworfen Then
@@ -303,10 +301,7 @@ Partial Public Class Spielbrett
                 Spieler_wechseln()
 
                 Anrede_festlegen(aktiver_Spieler)
-                ' lb_Anw refers to the same label, so &= appends to the text set just above
-                ' instead of replacing it.
-                lb_Anw = lb_Aufforderung
-                lb_Anw.Text &= ". Du kannst jetzt würfeln," & Anrede & Spielerliste(aktiver_Spieler, 0) & "."
+                lb_Aufforderung.Text &= ". Du kannst jetzt würfeln," & Anrede & Spielerliste(aktiver_Spieler, 0) & "."
                 Sounddauer = Sounddauer_feststellen("_ng")
                 If Not Eigene_Wahl Then
                     Aufforderung_sprechen("\_ng\" & Spielerliste(aktiver_Spieler, 0) & "_ng", Sounddauer)
@@ -319,8 +314,7 @@ Partial Public Class Spielbrett
                 rausgeworfen = False
                 lb_Aufforderung.Text = "Leider nicht geschafft! "
                 Anrede_festlegen(aktiver_Spieler)
-                lb_Anw = lb_Aufforderung
-                lb_Anw.Text &= Anweisungen_Brettspiel(1) & Anrede & Spielerliste(aktiver_Spieler, 0) & "."
+                lb_Aufforderung.Text &= Anweisungen_Brettspiel(1) & Anrede & Spielerliste(aktiver_Spieler, 0) & "."
                 Sounddauer = Sounddauer_feststellen("ng_")
                 If Not Eigene_Wahl Then
                     Aufforderung_sprechen("\ng_\ng_" & Spielerliste(aktiver_Spieler, 0), Sounddauer)
@@ -384,7 +378,6 @@ Partial Public Class Spielbrett
         Dim was_passiert As String     'Hilfsvariable für die varioablen Ausgaben
         Dim Ton_Nummer As String  'Nummer der Sounddatei, die abgespielt werden soll
         Dim Tondauer As Integer
-        Dim lb_Anw As System.Windows.Forms.Label
         Dim Fl As Short  'Hilfsvariable für Schleife
 
         Fr_Zaehler = 0
@@ -401,8 +394,7 @@ Partial Public Class Spielbrett
             Augenzahl = 0 : Aufgabe = ""
             Spieler_wechseln()
             Anrede_festlegen(aktiver_Spieler)
-            lb_Anw = lb_Aufforderung
-            lb_Anw.Text &= "Du bist an der Reihe," & Anrede & Spielerliste(aktiver_Spieler, 0) & ". "
+            lb_Aufforderung.Text &= "Du bist an der Reihe," & Anrede & Spielerliste(aktiver_Spieler, 0) & ". "
             bn_Wuerfel.Enabled = True
             bn_Wuerfel.Select()
         Else  'Felder prüfen ob ein Hindernis vorliegt
