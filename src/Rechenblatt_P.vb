@@ -242,7 +242,7 @@ Public Class Rechenblatt_P
             lb_Eingabe.Text = "'OK' oder 'Nächste Aufgabe'"
             bn_Naechste_A.Visible = True
         Else
-            lb_Eingabe.Text = CType(A_Zaehler, String) & ". Aufgabe, bitte Ergebnis eingeben!"
+            lb_Eingabe.Text = A_Zaehler & ". Aufgabe, bitte Ergebnis eingeben!"
             bn_Naechste_A.Visible = False
         End If
 
@@ -310,8 +310,8 @@ Public Class Rechenblatt_P
                 End If
                 Aufgabenstellung()
                 If Arbeitsblatt_drucken Then
-                    lb_Aufforderung.Text = "Aufgabe " & CType(A_Zaehler, String) & " in die Druckvorlage oder nicht?" & vbCr & "('OK' oder 'Nächste Aufgabe')"
-                    lb_Geloeste_Aufgaben.Text = "Gewählte Aufgaben: " & CType(geloest(S_Zaehler), String) & ungeloest
+                    lb_Aufforderung.Text = "Aufgabe " & A_Zaehler & " in die Druckvorlage oder nicht?" & vbCr & "('OK' oder 'Nächste Aufgabe')"
+                    lb_Geloeste_Aufgaben.Text = "Gewählte Aufgaben: " & geloest(S_Zaehler) & ungeloest
                     If Textaufgaben Then
                         tb_Antwort.Enabled = False
                         ' Worksheet preview: the solution is shown in the disabled answer field.
@@ -343,8 +343,8 @@ Public Class Rechenblatt_P
                         End Select
                     End If
                 Else
-                    lb_Aufforderung.Text = CType(A_Zaehler, String) & ". Aufgabe," & Anrede1 & Spielerliste(S_Zaehler, 0) & ", " & A_Satz & "!"
-                    lb_Geloeste_Aufgaben.Text = "Gelöste Aufgaben: " & CType(geloest(S_Zaehler), String) & ungeloest
+                    lb_Aufforderung.Text = A_Zaehler & ". Aufgabe," & Anrede1 & Spielerliste(S_Zaehler, 0) & ", " & A_Satz & "!"
+                    lb_Geloeste_Aufgaben.Text = "Gelöste Aufgaben: " & geloest(S_Zaehler) & ungeloest
                 End If
             Else
                 ' After the last player a new round starts. Outside worksheet mode A_Zaehler moves
@@ -390,7 +390,7 @@ Public Class Rechenblatt_P
             A_Zaehler = A_Zaehler + 1
             Aufgaben_Stellen()
         Else
-            lb_Eingabe.Text = CType(A_Zaehler, String) & ". Aufgabe, bitte Ergebnis eingeben!"
+            lb_Eingabe.Text = A_Zaehler & ". Aufgabe, bitte Ergebnis eingeben!"
             If Textaufgaben Then
                 Eingabe = tb_Antwort.Text
             Else
@@ -421,7 +421,7 @@ Public Class Rechenblatt_P
                 Zahl = CType(Eingabe, Double)
                 ' 0 to 9. Indexes Komm_Richtig here and, through richtig(), Sound_und_Laenge(1 to
                 ' 10); it must be set before richtig() runs.
-                Nr = CType(RND.Next(0, 10), Short)
+                Nr = RND.Next(0, 10)
 
                 ' Exact Double comparison. The generated values are whole numbers divided by 2 or
                 ' 100, or rounded to hundredths, so a typed answer with the same digits parses to
@@ -462,7 +462,7 @@ Public Class Rechenblatt_P
                     lb_Aufforderung.Text = "Richtig " & Spielerliste(S_Zaehler, 0) & Komm_Richtig(Nr)
                     Loesung_in_Druckvorlage("OK")
                     geloest(S_Zaehler) = geloest(S_Zaehler) + 1
-                    lb_Geloeste_Aufgaben.Text = "Gelöste Aufgaben: " & CType(geloest(S_Zaehler), String) & Aufgabenzahl
+                    lb_Geloeste_Aufgaben.Text = "Gelöste Aufgaben: " & geloest(S_Zaehler) & Aufgabenzahl
                     bn_Naechste_A.Visible = True
                     bn_Loesung.Visible = False
                 Else
@@ -516,16 +516,16 @@ Public Class Rechenblatt_P
         If Zeitwert >= 60 Then
             Minuten = CShort(Int(Zeitwert / 60))
             Sekunden = CShort(Zeitwert Mod 60)
-            Ergebniss = CType(Minuten, String) & " min " & CType(Sekunden, String) & " s"
+            Ergebniss = Minuten & " min " & Sekunden & " s"
         Else
-            Ergebniss = CType(Zeitwert, String) & " s"
+            Ergebniss = Zeitwert & " s"
         End If
         Return (Ergebniss)
     End Function
 
     Sub Zeit_aktualisieren()
         If Zeitgrenze Then
-            lb_Geloeste_Aufgaben.Text = "Gelöste Aufgaben: " & CType(geloest(S_Zaehler), String) & " in " & Zeit_umwandeln(Zeit * 60000 - Zeit_pro_Spieler(S_Zaehler))
+            lb_Geloeste_Aufgaben.Text = "Gelöste Aufgaben: " & geloest(S_Zaehler) & " in " & Zeit_umwandeln(Zeit * 60000 - Zeit_pro_Spieler(S_Zaehler))
             lb_Zeitanzeige.Text = Anrede & Spielerliste(S_Zaehler, 0) & ": noch " & Zeit_umwandeln(Zeit_pro_Spieler(S_Zaehler))
             StopUhr.Reset()
             StopUhr.Start()
@@ -630,13 +630,13 @@ Public Class Rechenblatt_P
             End Select
         End If
         If Wertung = "OK" Then
-            Druck(S_Zaehler, A_Zaehler, 1) = Druck(S_Zaehler, A_Zaehler, 1) & CType(Loesung1, String) & Einheit
+            Druck(S_Zaehler, A_Zaehler, 1) = Druck(S_Zaehler, A_Zaehler, 1) & Loesung1 & Einheit
         Else
             Druck(S_Zaehler, A_Zaehler, 1) = Druck(S_Zaehler, A_Zaehler, 1) & " ____________" & Einheit
         End If
         Druck(S_Zaehler, A_Zaehler, 1) = Druck(S_Zaehler, A_Zaehler, 1) & vbCr
         If Arbeitsblatt_drucken Then
-            Druck(2, A_Zaehler, 1) = Druck(2, A_Zaehler, 1) & CType(Loesung1, String) & Einheit & vbCr
+            Druck(2, A_Zaehler, 1) = Druck(2, A_Zaehler, 1) & Loesung1 & Einheit & vbCr
         End If
     End Sub
 
@@ -950,9 +950,9 @@ Public Class Rechenblatt_P
 
         ' Two-digit numbers get one space and one-digit numbers three, so the task texts line up.
         If A_Zaehler > 9 Then
-            A_Anzahl = CType(A_Zaehler, String) & ") "
+            A_Anzahl = A_Zaehler & ") "
         Else
-            A_Anzahl = CType(A_Zaehler, String) & ")   "
+            A_Anzahl = A_Zaehler & ")   "
         End If
         If Textaufgaben Then
             A_Text = A_Text & A_Anzahl & Text_in_Druckvorlage(lb_Aufgabe.Text, 75)
@@ -1217,8 +1217,8 @@ Public Class Rechenblatt_P
     Sub richtig()
         ' Sound_und_Laenge(Nr + 1) pairs with Komm_Richtig(Nr), which was read from Kommentar_(Nr
         ' + 1).txt. Nr must be drawn before this call.
-        Pfadname = Sound_und_Laenge(CType(Nr + 1, String), 0)
-        Soundzeit = CType(Sound_und_Laenge(CType(Nr + 1, String), 1), Integer)
+        Pfadname = Sound_und_Laenge(Nr + 1, 0)
+        Soundzeit = CType(Sound_und_Laenge(Nr + 1, 1), Integer)
         pb_Hinweis.Visible = True
         Sprechen()
     End Sub

@@ -1538,8 +1538,8 @@ Public Class Rechenblatt_Z
     ''' animation length in ms.
     ''' </summary>
     Sub richtig() 'neu
-        Pfadname = Sound_und_Laenge("" & Nr + 1, 0) 'Kommentar als Zahl
-        Soundzeit = Sound_und_Laenge("" & (Nr + 1), 1) 'Laenge als Zahl
+        Pfadname = Sound_und_Laenge(Nr + 1, 0) 'Kommentar als Zahl
+        Soundzeit = Sound_und_Laenge(Nr + 1, 1) 'Laenge als Zahl
         pb_Hinweis.Visible = True
         Sprechen()
     End Sub

@@ -89,123 +89,123 @@ Partial Public Class Spielbrett
                 ' valid row. Names match only exactly, including case and spaces.
                 Select Case Spielerliste(aktiver_Spieler, 0)
                     Case "Chefin"
-                        Soundlaenge = CStr(2250)
+                        Soundlaenge = "2250"
                     Case "Merlin"
-                        Soundlaenge = CStr(2400)
+                        Soundlaenge = "2400"
                     Case "Mr. Big"
-                        Soundlaenge = CStr(2600)
+                        Soundlaenge = "2600"
                     Case "Einstein"
-                        Soundlaenge = CStr(2250)
+                        Soundlaenge = "2250"
                     Case "Schlaumaus"
-                        Soundlaenge = CStr(3000)
+                        Soundlaenge = "3000"
                     Case "Dr. Schlau"
-                        Soundlaenge = CStr(2500)
+                        Soundlaenge = "2500"
                     Case "Mary Meister"
-                        Soundlaenge = CStr(2500)
+                        Soundlaenge = "2500"
                     Case "Harry Hirn"
-                        Soundlaenge = CStr(2300)
+                        Soundlaenge = "2300"
                     Case "Gripsy"
-                        Soundlaenge = CStr(2200)
+                        Soundlaenge = "2200"
                     Case "Lara"
-                        Soundlaenge = CStr(2550)
+                        Soundlaenge = "2550"
                     Case "Madame Curie"
-                        Soundlaenge = CStr(2600)
+                        Soundlaenge = "2600"
                     Case "Boss"
-                        Soundlaenge = CStr(2300)
+                        Soundlaenge = "2300"
                     Case Else
-                        Soundlaenge = CStr(2200)
+                        Soundlaenge = "2200"
                 End Select
             Case "ng_"
                 Select Case Spielerliste(aktiver_Spieler, 0)
                     Case "Schlaumaus"
-                        Soundlaenge = CStr(3700)
+                        Soundlaenge = "3700"
                     Case "Chefin"
-                        Soundlaenge = CStr(3250)
+                        Soundlaenge = "3250"
                     Case "Merlin"
-                        Soundlaenge = CStr(3300)
+                        Soundlaenge = "3300"
                     Case "Einstein"
-                        Soundlaenge = CStr(3540)
+                        Soundlaenge = "3540"
                     Case "Mr. Big"
-                        Soundlaenge = CStr(3450)
+                        Soundlaenge = "3450"
                     Case "Dr. Schlau"
-                        Soundlaenge = CStr(3700)
+                        Soundlaenge = "3700"
                     Case "Mary Meister"
-                        Soundlaenge = CStr(4300)
+                        Soundlaenge = "4300"
                     Case "Harry Hirn"
-                        Soundlaenge = CStr(3200)
+                        Soundlaenge = "3200"
                     Case "Gripsy"
-                        Soundlaenge = CStr(3350)
+                        Soundlaenge = "3350"
                     Case "Lara"
-                        Soundlaenge = CStr(3230)
+                        Soundlaenge = "3230"
                     Case "Madame Curie"
-                        Soundlaenge = CStr(3600)
+                        Soundlaenge = "3600"
                     Case "Boss"
-                        Soundlaenge = CStr(3100)
+                        Soundlaenge = "3100"
                     Case Else
-                        Soundlaenge = CStr(3100)
+                        Soundlaenge = "3100"
                 End Select
             Case "_ng"
                 Select Case Spielerliste(aktiver_Spieler, 0)
                     Case "Schlaumaus"
-                        Soundlaenge = CStr(4000)
+                        Soundlaenge = "4000"
                     Case "Chefin"
-                        Soundlaenge = CStr(3400)
+                        Soundlaenge = "3400"
                     Case "Merlin"
-                        Soundlaenge = CStr(3400)
+                        Soundlaenge = "3400"
                     Case "Einstein"
-                        Soundlaenge = CStr(3540)
+                        Soundlaenge = "3540"
                     Case "Mr. Big"
-                        Soundlaenge = CStr(3500)
+                        Soundlaenge = "3500"
                     Case "Dr. Schlau"
-                        Soundlaenge = CStr(3450)
+                        Soundlaenge = "3450"
                     Case "Mary Meister"
-                        Soundlaenge = CStr(3150)
+                        Soundlaenge = "3150"
                     Case "Harry Hirn"
-                        Soundlaenge = CStr(3300)
+                        Soundlaenge = "3300"
                     Case "Gripsy"
-                        Soundlaenge = CStr(3350)
+                        Soundlaenge = "3350"
                     Case "Lara"
-                        Soundlaenge = CStr(3230)
+                        Soundlaenge = "3230"
                     Case "Madame Curie"
-                        Soundlaenge = CStr(3600)
+                        Soundlaenge = "3600"
                     Case "Boss"
-                        Soundlaenge = CStr(3300)
+                        Soundlaenge = "3300"
                     Case Else
-                        Soundlaenge = CStr(3200)
+                        Soundlaenge = "3200"
                 End Select
             Case "n"
                 Select Case Spielerliste(aktiver_Spieler, 0)
                     Case "Chefin"
-                        Soundlaenge = CStr(2400)
+                        Soundlaenge = "2400"
                     Case "Merlin"
-                        Soundlaenge = CStr(2600)
+                        Soundlaenge = "2600"
                     Case "Mr. Big"
-                        Soundlaenge = CStr(2700)
+                        Soundlaenge = "2700"
                     Case "Einstein"
-                        Soundlaenge = CStr(2600)
+                        Soundlaenge = "2600"
                     Case "Schlaumaus"
-                        Soundlaenge = CStr(2850)
+                        Soundlaenge = "2850"
                     Case "Dr. Schlau"
-                        Soundlaenge = CStr(2650)
+                        Soundlaenge = "2650"
                     Case "Mary Meister"
-                        Soundlaenge = CStr(2300)
+                        Soundlaenge = "2300"
                     Case "Harry Hirn"
-                        Soundlaenge = CStr(2500)
+                        Soundlaenge = "2500"
                     Case "Gripsy"
-                        Soundlaenge = CStr(2500)
+                        Soundlaenge = "2500"
                     Case "Lara"
-                        Soundlaenge = CStr(2700)
+                        Soundlaenge = "2700"
                     Case "Madame Curie"
-                        Soundlaenge = CStr(2850)
+                        Soundlaenge = "2850"
                     Case "Boss"
-                        Soundlaenge = CStr(2300)
+                        Soundlaenge = "2300"
                     Case Else
-                        Soundlaenge = CStr(2300)
+                        Soundlaenge = "2300"
                 End Select
         End Select
         ' The result is a digit string boxed as Object, so under Option Strict a caller needs an
         ' explicit conversion such as CInt to get a number.
-        Return CObj(Soundlaenge)
+        Return Soundlaenge
     End Function
 
     ' Unterroutine um die Prozedur "Sprechen" in betriebsbereite Stellung zu bringen
