@@ -238,7 +238,7 @@ Partial Public Class Menue_PZ
                 AufgabenDruckenToolStripMenuItem.Checked = False
                 lb_Datei.Visible = False
                 Menue_aktivieren()
-                LW = 15
+                Hilfekennung = 15
             Else
                 Arbeitsblatt_drucken = True
                 lb_Datei.Visible = True
@@ -251,7 +251,7 @@ Partial Public Class Menue_PZ
                 rb_Sprache_nein.Checked = True
                 AufgabenDruckenToolStripMenuItem.Checked = True
                 TestenToolStripMenuItem.Text = "Übungsmodus"
-                LW = 35
+                Hilfekennung = 35
             End If
         End If
     End Sub
@@ -398,7 +398,7 @@ Partial Public Class Menue_PZ
 
     Sub Grundeinstellungen()
         Menue_deaktivieren()
-        LW = 55
+        Hilfekennung = 55
         gb_Grundeinstellungen.Visible = True
         Me.AcceptButton = bn_Grundeinstellungen_OK
         ' Cleared so that a later player selection returns to the menu instead of reopening this

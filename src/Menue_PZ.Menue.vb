@@ -14,7 +14,7 @@ Partial Public Class Menue_PZ
     Public Sub restaurieren()
         S_Zaehler = 1
         Menue_deaktivieren()
-        unsichtbar1()
+        Spielereingabe_unsichtbar()
         Eigene_Wahl = False
         AZ_Spieler = 0
         Spielerliste(1, 0) = ""
@@ -88,9 +88,9 @@ Partial Public Class Menue_PZ
     End Sub
 
     Private Sub HilfeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem.Click
-        ' The help opens on the topic given by LW; it is 0 until Menue_aktivieren has run at least
-        ' once.
-        Lernspielhilfe.Hilfekennung = LW
+        ' The help opens on the topic given by Hilfekennung, which the load and each dialog set to
+        ' their own page.
+        Lernspielhilfe.Hilfekennung = Hilfekennung
         Lernspielhilfe.Show()
     End Sub
 
@@ -128,8 +128,8 @@ Partial Public Class Menue_PZ
         lb_Wuerfelspiel.Enabled = True
         lb_Zinsjahr.Enabled = True
 
-        ' Re-enabling the menu always returns the learning route to free calculation.
-        LW = 15
+        ' Re-enabling the menu always returns the help to its general page.
+        Hilfekennung = 15
     End Sub
 
     Public Sub Mitspieler_anzeigen()

@@ -40,7 +40,7 @@ Partial Public Class Menue_PZ
         moegl_Aufgaben_Minute = 2
 
         Bildzaehler = 2 : Eigene_Wahl = True
-        LW = 1
+        Hilfekennung = 1
         Kennung = 6
         lb_Wer_spielt.Visible = False
         lb_Spieler_1.Visible = False : lb_Spieler_2.Visible = False : lb_Spieler_3.Visible = False
@@ -172,7 +172,7 @@ Partial Public Class Menue_PZ
         If Arbeitsblatt_drucken Then
             MessageBox.Show("Bitte vorher 'Arbeitsblatt drucken' ausschalten!")
         Else
-            Menue_deaktivieren() : LW = 10
+            Menue_deaktivieren() : Hilfekennung = 10
             restaurieren()
         End If
     End Sub
@@ -198,7 +198,7 @@ Partial Public Class Menue_PZ
             mw_sichtbar()
         End If
     End Sub
-    Sub unsichtbar1()
+    Sub Spielereingabe_unsichtbar()
         gb_Zeit.Visible = False
         lb_Spielerzahl.Visible = False
         lb_Professor.Visible = False : tb_SNamen.Visible = False : bn_Spieler_ein.Visible = False
@@ -227,7 +227,7 @@ Partial Public Class Menue_PZ
         ' player always share a row of Spielerliste.
         If S_Zaehler = Spielerzahl Then
             gb_Spieler.Visible = False
-            unsichtbar1()
+            Spielereingabe_unsichtbar()
             Spieler_festlegen()
             Spielfiguren_laden()
             ' The counter is reset so that a later re-registration starts again at the first

@@ -189,7 +189,7 @@ Partial Public Class Menue_PZ
     Private Bildzaehler As Short 'für die Animation
     Private Aufgabenzahl As Short ' Anzahl der zu lösenden Aufgaben
     Private gewaehlt As Short
-    Private LW As Short ' Position der einzelnen Label
+    Private Hilfekennung As Short ' Thema der Programmhilfe
     ''' <summary>
     ''' Eleven pictures, indices 0 to 10.
     ''' </summary>

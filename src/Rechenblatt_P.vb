@@ -695,50 +695,49 @@ Public Class Rechenblatt_P
         End Select
     End Sub
     ''' <summary>
-    ''' Builds one task. In the number layout, Grundwert is shown in tb_Prozentsatz, Prozentzahl in
-    ''' tb_Prozentwert and P_Aufgabe in tb_Grundwert, so P_Aufgabe = Prozentzahl * 100 / Grundwert.
-    ''' Example: Grundwert 20 and Prozentzahl 30 give P_Aufgabe 150.
+    ''' Builds one task from Prozentsatz and Prozentwert, with Grundwert = Prozentwert * 100 /
+    ''' Prozentsatz. Example: Prozentsatz 20 and Prozentwert 30 give Grundwert 150.
     ''' </summary>
     Sub Aufgabenstellung()
-        Dim Temp, P_Aufgabe, Prozentzahl, Grundwert As Double
+        Dim Temp, Grundwert, Prozentwert, Prozentsatz As Double
         Dim P_L, G_L, Ps_L As String
         Dim Einheitenzahl, Art_der_Aufgabe, BZ As Short
 
         If Textaufgaben Then
             If Kopfrechnen Then
-                Grundwert = RND.Next(1, 7) * 5 ' Dieses ergibt Zahlen zwischen 5 und 30
+                Prozentsatz = RND.Next(1, 7) * 5 ' Dieses ergibt Zahlen zwischen 5 und 30
             Else
                 ' Halves from 1.5 to 29.5.
-                Grundwert = RND.Next(3, 60) / 2
+                Prozentsatz = RND.Next(3, 60) / 2
             End If
         Else
             If Kopfrechnen Then
-                Grundwert = RND.Next(1, 17) * 5 ' Dieses ergibt Grundwerte zwischen 5 und 80
+                Prozentsatz = RND.Next(1, 17) * 5 ' Dieses ergibt Prozentsätze zwischen 5 und 80
             Else
                 ' Halves from 1.5 to 89.5.
-                Grundwert = RND.Next(3, 180) / 2
+                Prozentsatz = RND.Next(3, 180) / 2
             End If
         End If
 
-        ' Prozentsatz bestimmen
+        ' Prozentwert bestimmen
         If Kopfrechnen Then
             Do
-                Prozentzahl = RND.Next(1, 15) * 10
-                ' Draws the multiple of 10 again until Prozentzahl * 100 / Grundwert has at most
-                ' two decimals. Example: Grundwert 30 rejects 20 (66.666...) and accepts 30 (100).
-                ' For every Grundwert from 5 to 80 in steps of 5, some factor from 10 to 140
+                Prozentwert = RND.Next(1, 15) * 10
+                ' Draws the multiple of 10 again until Prozentwert * 100 / Prozentsatz has at most
+                ' two decimals. Example: Prozentsatz 30 rejects 20 (66.666...) and accepts 30 (100).
+                ' For every Prozentsatz from 5 to 80 in steps of 5, some factor from 10 to 140
                 ' passes, so the loop ends.
-                If Int(100 * (Prozentzahl * 100 / Grundwert) + 0.5) / 100 = Prozentzahl * 100 / Grundwert Then
+                If Int(100 * (Prozentwert * 100 / Prozentsatz) + 0.5) / 100 = Prozentwert * 100 / Prozentsatz Then
                     Exit Do
                 End If
             Loop
         Else
             ' 1.10 to 999.89 in hundredths.
-            Prozentzahl = RND.Next(110, 99990) / 100
+            Prozentwert = RND.Next(110, 99990) / 100
         End If
         ' Rounded to hundredths. Kopfrechnen values come out exact because of the loop above;
         ' other values are rounded, e.g. 12.34 * 100 / 7.5 = 164.5333 becomes 164.53.
-        P_Aufgabe = Int(100 * (Prozentzahl * 100 / Grundwert) + 0.5) / 100
+        Grundwert = Int(100 * (Prozentwert * 100 / Prozentsatz) + 0.5) / 100
         If Textaufgaben Then
             BZ = CShort(RND.Next(1, 11)) ' Bestimmt, welcher Text aus Aufgabentexte() gewählt wird
             Select Case RechenartTemp
@@ -757,42 +756,42 @@ Public Class Rechenblatt_P
 
             Einheitenzahl = CShort(Len(Aufgabenstring) - 1)
 
-            ' The last three characters hold the rate, which is read into Grundwert and then
+            ' The last three characters hold the rate, which is read into Prozentsatz and then
             ' blanked with three spaces so the length and Einheitenzahl stay valid. The last
             ' character is then a space, so the '+' and '-' checks below do not fire for these
             ' texts.
             If Aufgabenstring.Contains("MwSt") Then
-                Grundwert = CDbl(Aufgabenstring.Substring(Einheitenzahl - 2, 3))
-                P_Aufgabe = Int(100 * (Prozentzahl * 100 / Grundwert) + 0.5) / 100
+                Prozentsatz = CDbl(Aufgabenstring.Substring(Einheitenzahl - 2, 3))
+                Grundwert = Int(100 * (Prozentwert * 100 / Prozentsatz) + 0.5) / 100
                 Aufgabenstring = Aufgabenstring.Substring(0, Einheitenzahl - 2) & "   "
             End If
 
             ' Textrechnung
             If Aufgabenstring(Einheitenzahl) = "+" Then
-                ' A trailing '+' bases the task on 100 + Grundwert: Prozentzahl 240 with Grundwert
+                ' A trailing '+' bases the task on 100 + Prozentsatz: Prozentwert 240 with Prozentsatz
                 ' 20 gives 240 * 100 / 120 = 200. The marker is replaced by a space to keep the
                 ' length.
-                Temp = 100 + Grundwert
-                P_Aufgabe = Int(100 * (Prozentzahl * 100 / Temp) + 0.5) / 100
+                Temp = 100 + Prozentsatz
+                Grundwert = Int(100 * (Prozentwert * 100 / Temp) + 0.5) / 100
                 Aufgabenstring = Aufgabenstring.Substring(0, Einheitenzahl) & " "
             End If
-            ' The same with 100 - Grundwert: 160 with 20 gives 160 * 100 / 80 = 200.
+            ' The same with 100 - Prozentsatz: 160 with 20 gives 160 * 100 / 80 = 200.
             If Aufgabenstring(Einheitenzahl) = "-" Then
-                Temp = 100 - Grundwert
-                P_Aufgabe = Int(100 * (Prozentzahl * 100 / Temp) + 0.5) / 100
+                Temp = 100 - Prozentsatz
+                Grundwert = Int(100 * (Prozentwert * 100 / Temp) + 0.5) / 100
                 Aufgabenstring = Aufgabenstring.Substring(0, Einheitenzahl) & " "
             End If
             Select Case RechenartTemp
                 Case 10
                     ' Wert1 fills "gg", Wert2 "ps" and Wert3 "pw". The value the pupil must find
                     ' is passed as 0.
-                    lb_Aufgabe.Text = Werte_in_den_Text(Aufgabenstring, P_Aufgabe, Grundwert, 0)
+                    lb_Aufgabe.Text = Werte_in_den_Text(Aufgabenstring, Grundwert, Prozentsatz, 0)
 
                 Case 11
-                    lb_Aufgabe.Text = Werte_in_den_Text(Aufgabenstring, 0, Grundwert, Prozentzahl)
+                    lb_Aufgabe.Text = Werte_in_den_Text(Aufgabenstring, 0, Prozentsatz, Prozentwert)
 
                 Case 12
-                    lb_Aufgabe.Text = Werte_in_den_Text(Aufgabenstring, P_Aufgabe, 0, Prozentzahl)
+                    lb_Aufgabe.Text = Werte_in_den_Text(Aufgabenstring, Grundwert, 0, Prozentwert)
 
             End Select
 
@@ -804,7 +803,7 @@ Public Class Rechenblatt_P
 
         Select Case RechenartTemp
             Case 10
-                Loesung1 = Prozentzahl
+                Loesung1 = Prozentwert
                 P_L = Kommastellen(Loesung1)
                 If Textaufgaben Then
                     If Aufgabe_in_die_Datei Then
@@ -821,14 +820,14 @@ Public Class Rechenblatt_P
                     tb_Grundwert.ReadOnly = True
                     tb_Prozentsatz.ReadOnly = True
                     tb_Prozentwert.ReadOnly = False
-                    tb_Grundwert.Text = Zahl_in_Text(P_Aufgabe)
-                    tb_Prozentsatz.Text = CType(Grundwert, String)
+                    tb_Grundwert.Text = Zahl_in_Text(Grundwert)
+                    tb_Prozentsatz.Text = CType(Prozentsatz, String)
                     If Aufgabe_in_die_Datei Then
                         tb_Prozentwert.Select()
                     End If
                 End If
             Case 11
-                Loesung1 = P_Aufgabe
+                Loesung1 = Grundwert
                 G_L = Kommastellen(Loesung1)
                 If Textaufgaben Then
                     If Aufgabe_in_die_Datei Then
@@ -842,15 +841,15 @@ Public Class Rechenblatt_P
                     tb_Grundwert.ReadOnly = False
                     tb_Prozentsatz.ReadOnly = True
                     tb_Prozentwert.ReadOnly = True
-                    tb_Prozentsatz.Text = CType(Grundwert, String)
-                    tb_Prozentwert.Text = Zahl_in_Text(Prozentzahl)
+                    tb_Prozentsatz.Text = CType(Prozentsatz, String)
+                    tb_Prozentwert.Text = Zahl_in_Text(Prozentwert)
                     If Aufgabe_in_die_Datei Then
                         tb_Grundwert.Select()
                     End If
                 End If
 
             Case 12
-                Loesung1 = Grundwert
+                Loesung1 = Prozentsatz
                 Ps_L = Kommastellen(Loesung1)
                 If Textaufgaben Then
                     A_Satz = Aufforderungen_PZ(0) & Ps_L
@@ -864,8 +863,8 @@ Public Class Rechenblatt_P
                     tb_Grundwert.ReadOnly = True
                     tb_Prozentsatz.ReadOnly = False
                     tb_Prozentwert.ReadOnly = True
-                    tb_Prozentwert.Text = Zahl_in_Text(Prozentzahl)
-                    tb_Grundwert.Text = Zahl_in_Text(P_Aufgabe)
+                    tb_Prozentwert.Text = Zahl_in_Text(Prozentwert)
+                    tb_Grundwert.Text = Zahl_in_Text(Grundwert)
                     If Aufgabe_in_die_Datei Then
                         tb_Prozentsatz.Select()
                     End If
@@ -1118,27 +1117,27 @@ Public Class Rechenblatt_P
         Dim Druckzeile(20) As String
         Dim Zeilenanzahl As Short = 1
         Dim Ergebnis As String = ""
-        Dim z57 As Short
+        Dim Umbruch As Short
 
         Do
             If Len(TA) > Laenge Then
-                For z56 As Short = Laenge To 0 Step -1
-                    If TA.Substring(z56, 1) = " " Then
-                        z57 = z56
+                For i As Short = Laenge To 0 Step -1
+                    If TA.Substring(i, 1) = " " Then
+                        Umbruch = i
                         Exit For
                     End If
-                Next z56
-                Druckzeile(Zeilenanzahl) = TA.Substring(0, z57) + vbCr
-                TA = "      " & TA.Substring(z57 + 1, Len(TA) - z57 - 1)
+                Next i
+                Druckzeile(Zeilenanzahl) = TA.Substring(0, Umbruch) + vbCr
+                TA = "      " & TA.Substring(Umbruch + 1, Len(TA) - Umbruch - 1)
                 Zeilenanzahl += 1
             Else
                 Druckzeile(Zeilenanzahl) = TA
                 Exit Do
             End If
         Loop
-        For z68 As Short = 1 To Zeilenanzahl
-            Ergebnis += Druckzeile(z68)
-        Next z68
+        For i As Short = 1 To Zeilenanzahl
+            Ergebnis += Druckzeile(i)
+        Next i
         Return (Ergebnis)
     End Function
 
@@ -1175,16 +1174,16 @@ Public Class Rechenblatt_P
         lb_Benennung_G.Visible = False
     End Sub
     Sub Kommentare_laden()
-        For z29 As Short = 0 To 9
+        For i As Short = 0 To 9
             ' Kommentar_1 to Kommentar_10 go into indices 0 to 9.
-            Komm_Richtig(z29) = System.IO.File.ReadAllText(Pfad & "\Texte\Kommentar_" & z29 + 1 & ".txt")
-        Next z29
+            Komm_Richtig(i) = System.IO.File.ReadAllText(Pfad & "\Texte\Kommentar_" & i + 1 & ".txt")
+        Next i
     End Sub
     Sub Aufforderungen_PZ_laden()
-        For z32 As Short = 0 To 11
+        For i As Short = 0 To 11
             ' PZ_9 to PZ_11 are the decimals hints picked by Kommastellen.
-            Aufforderungen_PZ(z32) = System.IO.File.ReadAllText(Pfad & "\Texte\PZ_" & z32 & ".txt")
-        Next z32
+            Aufforderungen_PZ(i) = System.IO.File.ReadAllText(Pfad & "\Texte\PZ_" & i & ".txt")
+        Next i
     End Sub
     Private Sub bn_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Hilfe.Click
         Sprechen_abbrechen()

@@ -568,14 +568,14 @@ Public Class Rechenblatt_Z
     ''' s", and 59400 ms gives "59 s".
     ''' </summary>
     Function Zeit_umwandeln(ByVal Zeitwert As Double)
-        Dim m_pro_s As Short
-        Dim s_pro_m As Short
+        Dim Minuten As Short
+        Dim Sekunden As Short
         Dim Zeit_geaendert As String
         Zeitwert = Int((Zeitwert / 1000) + 0.5) 'auf 1000er genau runden
         If Zeitwert >= 60 Then
-            m_pro_s = Int(Zeitwert / 60) 'Ganzzahldivision!!!
-            s_pro_m = Zeitwert Mod 60
-            Zeit_geaendert = m_pro_s & " min " & s_pro_m & " s"
+            Minuten = Int(Zeitwert / 60) 'Ganzzahldivision!!!
+            Sekunden = Zeitwert Mod 60
+            Zeit_geaendert = Minuten & " min " & Sekunden & " s"
         Else
             Zeit_geaendert = Zeitwert & " s"
         End If
@@ -1100,10 +1100,10 @@ Public Class Rechenblatt_Z
     ''' days in multiples of 30 from 30 to 360, or 1 to 12 months without 7 and 11. Otherwise it
     ''' gives 5 to Tage_Zinsjahr - 1 days, or 1 to 12 months.
     ''' </summary>
-    Function Zeit_bestimmen(ByVal xxx As Short) As Single
+    Function Zeit_bestimmen(ByVal Zeit_x As Short) As Single
         Dim t As Single
         If Kopfrechnen Then
-            If xxx = Tage_Zinsjahr Then
+            If Zeit_x = Tage_Zinsjahr Then
                 t = 30 * RND.Next(1, 13) 'in Tagen - 1 bis 12 Monate
                 lb_Benennung_Zeit.Text = "Tage"
             Else
@@ -1117,7 +1117,7 @@ Public Class Rechenblatt_Z
                 End If
             End If
         Else
-            If xxx = Tage_Zinsjahr Then
+            If Zeit_x = Tage_Zinsjahr Then
                 t = RND.Next(5, Tage_Zinsjahr) 'Tage
                 lb_Benennung_Zeit.Text = "Tage"
             Else

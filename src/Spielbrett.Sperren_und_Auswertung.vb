@@ -308,7 +308,7 @@ Partial Public Class Spielbrett
 
     Public Sub Auswertung_erstellen()
         pb_Anzeige_Sp.Visible = False
-        Dim Platz_1, Platz_2, Platz_3, P_1, P_2, P_3, Sieger_Nummer As Short
+        Dim Zweiter_Nummer, Dritter_Nummer, Differenz, P_1, P_2, P_3, Sieger_Nummer As Short
         Select Case Kennung
             Case 6
                 ' Only for Kennung 6 are the points replaced, by twice the tasks solved on the P
@@ -327,23 +327,23 @@ Partial Public Class Spielbrett
         If AZ_Spieler = 2 Then
             P_1 = Platzzaehler(1) + Punkte(1)
             P_2 = Platzzaehler(2) + Punkte(2)
-            ' Platz_3 holds the score difference here, not a player. Sieger_Nummer fills the first
-            ' row, Platz_1 the second and Platz_2 the third. Example: 10 against 14 gives -4, so
-            ' player 2 wins and player 1 is second.
-            Platz_3 = P_1 - P_2
-            Select Case Platz_3
+            ' Sieger_Nummer fills the first row, Zweiter_Nummer the second and Dritter_Nummer the
+            ' third. Example: 10 against 14 gives a Differenz of -4, so player 2 wins and player 1
+            ' is second.
+            Differenz = P_1 - P_2
+            Select Case Differenz
                 Case Is = 0
                     Sieger_Nummer = 1
-                    Platz_1 = 2
+                    Zweiter_Nummer = 2
                     ' On a tie, player 1 fills the first row and the second row is labelled as
                     ' winner too.
                     lb_2_Platz.Text = "Sieger:"
                 Case Is < 0
                     Sieger_Nummer = 2
-                    Platz_1 = 1
+                    Zweiter_Nummer = 1
                 Case Is > 0
                     Sieger_Nummer = 1
-                    Platz_1 = 2
+                    Zweiter_Nummer = 2
             End Select
         Else
             P_1 = Platzzaehler(1) + Punkte(1)
@@ -351,37 +351,37 @@ Partial Public Class Spielbrett
             P_3 = Platzzaehler(3) + Punkte(3)
             If P_1 > Math.Max(P_2, P_3) Then
                 Sieger_Nummer = 1
-                Platz_3 = P_2 - P_3
-                Select Case Platz_3
+                Differenz = P_2 - P_3
+                Select Case Differenz
                     Case Is = 0
-                        Platz_1 = 2 : Platz_2 = 3
+                        Zweiter_Nummer = 2 : Dritter_Nummer = 3
                         lb_3_Platz.Text = "2. Platz:"
                     Case Is < 0
-                        Platz_1 = 3 : Platz_2 = 2
+                        Zweiter_Nummer = 3 : Dritter_Nummer = 2
                     Case Is > 0
-                        Platz_1 = 2 : Platz_2 = 3
+                        Zweiter_Nummer = 2 : Dritter_Nummer = 3
                 End Select
             Else
                 ' Player 1 ties with the higher of players 2 and 3, so the first two rows both
                 ' read winner. If all three scores are equal, the third row does as well.
                 If P_1 = Math.Max(P_2, P_3) Then
-                    Sieger_Nummer = 1 : Platz_3 = P_2 - P_3
+                    Sieger_Nummer = 1 : Differenz = P_2 - P_3
                     lb_2_Platz.Text = "Sieger:"
                     lb_3_Platz.Text = "2. Platz:"
-                    Select Case Platz_3
+                    Select Case Differenz
                         Case Is = 0
-                            Platz_1 = 2 : Platz_2 = 3
+                            Zweiter_Nummer = 2 : Dritter_Nummer = 3
                             lb_3_Platz.Text = "Sieger:"
                         Case Is < 0
-                            Platz_1 = 3 : Platz_2 = 2
+                            Zweiter_Nummer = 3 : Dritter_Nummer = 2
                         Case Is > 0
-                            Platz_1 = 2 : Platz_2 = 3
+                            Zweiter_Nummer = 2 : Dritter_Nummer = 3
                     End Select
                 Else
-                    Platz_3 = P_2 - P_3
-                    Select Case Platz_3
+                    Differenz = P_2 - P_3
+                    Select Case Differenz
                         Case Is = 0
-                            Sieger_Nummer = 2 : Platz_1 = 3 : Platz_2 = 1
+                            Sieger_Nummer = 2 : Zweiter_Nummer = 3 : Dritter_Nummer = 1
                             lb_3_Platz.Text = "2. Platz:"
                             lb_2_Platz.Text = "Sieger:"
                         Case Is < 0
@@ -389,10 +389,10 @@ Partial Public Class Spielbrett
                             ' If players 1 and 2 tie behind player 3, player 2 takes the second
                             ' row. In the next case a tie between players 1 and 3 gives the second
                             ' row to player 3.
-                            If P_1 > P_2 Then Platz_1 = 1 : Platz_2 = 2 Else Platz_1 = 2 : Platz_2 = 1
+                            If P_1 > P_2 Then Zweiter_Nummer = 1 : Dritter_Nummer = 2 Else Zweiter_Nummer = 2 : Dritter_Nummer = 1
                         Case Is > 0
                             Sieger_Nummer = 2
-                            If P_1 > P_3 Then Platz_1 = 1 : Platz_2 = 3 Else Platz_1 = 3 : Platz_2 = 1
+                            If P_1 > P_3 Then Zweiter_Nummer = 1 : Dritter_Nummer = 3 Else Zweiter_Nummer = 3 : Dritter_Nummer = 1
                     End Select
                 End If
             End If
@@ -403,17 +403,17 @@ Partial Public Class Spielbrett
         lb_Sieger_W.Text = Platzzaehler(Sieger_Nummer)
         lb_Sieger_F.Text = Punkte(Sieger_Nummer)
         lb_Sieger_Gesamt.Text = Platzzaehler(Sieger_Nummer) + Punkte(Sieger_Nummer)
-        pb_Auswertung_2.Image = Spielfiguren(Platz_1 + 3)
-        lb_Name_2.Text = Spielerliste(Platz_1, 0)
-        lb_Platz2_W.Text = Platzzaehler(Platz_1)
-        lb_Platz2_F.Text = Punkte(Platz_1)
-        lb_Platz2_Gesamt.Text = Platzzaehler(Platz_1) + Punkte(Platz_1)
+        pb_Auswertung_2.Image = Spielfiguren(Zweiter_Nummer + 3)
+        lb_Name_2.Text = Spielerliste(Zweiter_Nummer, 0)
+        lb_Platz2_W.Text = Platzzaehler(Zweiter_Nummer)
+        lb_Platz2_F.Text = Punkte(Zweiter_Nummer)
+        lb_Platz2_Gesamt.Text = Platzzaehler(Zweiter_Nummer) + Punkte(Zweiter_Nummer)
         If AZ_Spieler = 3 Then
-            pb_Auswertung_3.Image = Spielfiguren(Platz_2 + 3)
-            lb_Name_3.Text = Spielerliste(Platz_2, 0)
-            lb_Platz3_W.Text = Platzzaehler(Platz_2)
-            lb_Platz3_F.Text = Punkte(Platz_2)
-            lb_Platz3_Gesamt.Text = Platzzaehler(Platz_2) + Punkte(Platz_2)
+            pb_Auswertung_3.Image = Spielfiguren(Dritter_Nummer + 3)
+            lb_Name_3.Text = Spielerliste(Dritter_Nummer, 0)
+            lb_Platz3_W.Text = Platzzaehler(Dritter_Nummer)
+            lb_Platz3_F.Text = Punkte(Dritter_Nummer)
+            lb_Platz3_Gesamt.Text = Platzzaehler(Dritter_Nummer) + Punkte(Dritter_Nummer)
             pb_Auswertung_3.Visible = True
             lb_Platz3_F.Visible = True
             lb_Platz3_W.Visible = True

@@ -230,9 +230,9 @@ Partial Public Class Spielbrett
     End Function
 
     Private Sub bn_Loch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Loch.Click
-        Dim x As Short = Convert.ToInt16(nd_Loch.Value)
+        Dim Zielfeld As Short = Convert.ToInt16(nd_Loch.Value)
         ' An unusable target keeps gb_Loch open and asks again. Nothing on the board changes.
-        If Platznummern(x, 3) = "besetzt" Or Platznummern(x, 0) = "s" Or Platznummern(x, 0) = "e" Then
+        If Platznummern(Zielfeld, 3) = "besetzt" Or Platznummern(Zielfeld, 0) = "s" Or Platznummern(Zielfeld, 0) = "e" Then
             Anrede_festlegen(aktiver_Spieler)
             lb_Aufforderung.Text = Anweisungen_Brettspiel(10) & Anrede & Spielerliste(aktiver_Spieler, 0) & ". "
             lb_Aufforderung.Text &= Anweisungen_Brettspiel(11)
@@ -242,8 +242,8 @@ Partial Public Class Spielbrett
             ' The pit is cleared from the landing field before it is set on the chosen field, so
             ' exactly one pit marker moves.
             Platznummern(Zugende, 0) = ""
-            Platznummern(x, 0) = "s"
-            Loch_schieben(x)
+            Platznummern(Zielfeld, 0) = "s"
+            Loch_schieben(Zielfeld)
             Spielerwechsel()
         End If
     End Sub
