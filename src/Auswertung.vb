@@ -289,10 +289,6 @@ Public Class Auswertung
                 Select Case Wertung_1
                     Case 0
                         lb_Note.Text = Text_Auswertung(1) & vbCr & "(" & Wertungsgrenze & " Aufgaben)!"
-                        ' Joins the names of the selected quantities Auswahl(1..Ende). For
-                        ' example, Ende 2 with codes 10 and 11 gives "Prozentwert, Grundwert".
-                        ' Prozentsatz (12) and Zeit (23) get no separator after them. Unknown
-                        ' codes add nothing.
                         Pfadname = "\sound\Mehr_bearbeiten.wav"
                         Soundzeit = 3177
                     Case 1
@@ -1380,6 +1376,9 @@ Public Class Auswertung
 
     Function TeilaufgabenKette_PZ(ByVal Art As Int16) As String
         Dim Wert As String = ""
+        ' Joins the names of the selected quantities Auswahl(1..Ende). For example, Ende 2 with
+        ' codes 10 and 11 gives "Prozentwert, Grundwert". Prozentsatz (12) and Zeit (23) get no
+        ' separator after them. Unknown codes add nothing.
         For i As Int16 = 1 To Ende
             Select Case Auswahl(i)
                 Case 10

@@ -4,8 +4,6 @@ Option Explicit On
 Partial Public Class Menue_PZ
     Inherits System.Windows.Forms.Form
 
-    ' Timer
-
     ''' <summary>
     ''' Resets player selection to its starting state: no players, all twelve figures selectable
     ''' with their default names, and the menu locked until selection finishes. Spielerliste must

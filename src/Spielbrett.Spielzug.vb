@@ -1,8 +1,6 @@
 Partial Public Class Spielbrett
     Inherits System.Windows.Forms.Form
 
-    'Variablendefinition BRettspiel_vb
-
     Private Sub bn_Ereignis_ausfuehren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bn_Ereignis_ausfuehren.Click
         gb_Ereignis.Visible = False
         bn_Ereignis_stopp.Enabled = True

@@ -2,8 +2,6 @@
 Partial Public Class Spielbrett
     Inherits System.Windows.Forms.Form
 
-    'Wird vom Windows Form-Designer benötigt.
-
     'Öffentliche Objekte
     Dim RND As New System.Random(Now.Millisecond)   '---> für Zufallszahlengenerator (Millisekunden)
     Dim Fachgebiet As String                        '---> str. Variable zum Einlesen des für das Sq. ausgew. Fachgebietes
