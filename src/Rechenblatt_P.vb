@@ -1297,46 +1297,46 @@ Public Class Rechenblatt_P
     ''' name is the player's name; with it, m_n or w_n is chosen by Spielerliste(n, 1).
     ''' </summary>
     Sub Spielfiguren_laden()
-        Dim x As String
+        Dim figur As String
         For Z As Short = 1 To AZ_Spieler
             Select Case Z
                 Case 1
                     If Eigene_Wahl = False Then
-                        x = Spielerliste(1, 0)
+                        figur = Spielerliste(1, 0)
 
                     Else
                         If Spielerliste(1, 1) = "m" Then
-                            x = "m_1"
+                            figur = "m_1"
                         Else
-                            x = "w_1"
+                            figur = "w_1"
                         End If
                     End If
-                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & x & ".jpg")
-                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/_" & x & ".jpg")
+                    Spielfiguren(1) = Image.FromFile(Pfad & "/Bilder/" & figur & ".jpg")
+                    Spielfiguren(4) = Image.FromFile(Pfad & "/Bilder/_" & figur & ".jpg")
                 Case 2
                     If Eigene_Wahl = False Then
-                        x = Spielerliste(2, 0)
+                        figur = Spielerliste(2, 0)
                     Else
                         If Spielerliste(2, 1) = "m" Then
-                            x = "m_2"
+                            figur = "m_2"
                         Else
-                            x = "w_2"
+                            figur = "w_2"
                         End If
                     End If
-                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & x & ".jpg")
-                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/_" & x & ".jpg")
+                    Spielfiguren(2) = Image.FromFile(Pfad & "/Bilder/" & figur & ".jpg")
+                    Spielfiguren(5) = Image.FromFile(Pfad & "/Bilder/_" & figur & ".jpg")
                 Case 3
                     If Eigene_Wahl = False Then
-                        x = Spielerliste(3, 0)
+                        figur = Spielerliste(3, 0)
                     Else
                         If Spielerliste(3, 1) = "m" Then
-                            x = "m_3"
+                            figur = "m_3"
                         Else
-                            x = "w_3"
+                            figur = "w_3"
                         End If
                     End If
-                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & x & ".jpg")
-                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/_" & x & ".jpg")
+                    Spielfiguren(3) = Image.FromFile(Pfad & "/Bilder/" & figur & ".jpg")
+                    Spielfiguren(6) = Image.FromFile(Pfad & "/Bilder/_" & figur & ".jpg")
             End Select
         Next Z
     End Sub
